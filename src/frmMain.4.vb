@@ -96,71 +96,71 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub C1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1.Click
         ' Setting Value raises ValueChanged, so the value label and any group move update exactly
         ' as if the slider had been dragged. This throws if 1500 is outside the slider's range.
         sld1.Value = 1500
     End Sub
 
-    Private Sub C2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C2.Click
         sld2.Value = 1500
     End Sub
 
-    Private Sub C3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C3.Click
         sld3.Value = 1500
 
     End Sub
 
-    Private Sub C4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C4.Click
         sld4.Value = 1500
 
     End Sub
-    Private Sub C5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C5.Click
         sld5.Value = 1500
 
     End Sub
-    Private Sub C6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C6.Click
         sld6.Value = 1500
 
     End Sub
-    Private Sub C7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C7.Click
         sld7.Value = 1500
 
     End Sub
-    Private Sub C8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C8.Click
         sld8.Value = 1500
 
     End Sub
-    Private Sub C9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C9.Click
         sld9.Value = 1500
 
     End Sub
-    Private Sub C10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C10.Click
         sld10.Value = 1500
 
     End Sub
 
-    Private Sub C11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C11.Click
         sld11.Value = 1500
 
     End Sub
-    Private Sub C12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C12.Click
         sld12.Value = 1500
 
     End Sub
-    Private Sub C13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C13.Click
         sld13.Value = 1500
 
     End Sub
-    Private Sub C14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C14.Click
         sld14.Value = 1500
 
     End Sub
-    Private Sub C15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C15.Click
         sld15.Value = 1500
 
     End Sub
-    Private Sub C16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C16.Click
         sld16.Value = 1500
 
     End Sub
@@ -172,7 +172,7 @@ Partial Public Class frmMain
         sld18.Value = 1500
 
     End Sub
-    Private Sub lblS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS1.Click
         ' InputBox returns an empty string on Cancel as well as on an empty entry, so both paths
         ' show the message and keep the old name.
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS1.Text, lblS1.Text)
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS2.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS2.Text, lblS2.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -203,7 +203,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS3.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS3.Text, lblS3.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -215,7 +215,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS4.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS4.Text, lblS4.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -227,7 +227,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS5.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS5.Text, lblS5.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -239,7 +239,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS6.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS6.Text, lblS6.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -251,7 +251,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS7.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS7.Text, lblS7.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -263,7 +263,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS8.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS8.Text, lblS8.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -275,7 +275,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS9.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS9.Text, lblS9.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS10.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS10.Text, lblS10.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -299,7 +299,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS11.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS11.Text, lblS11.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -311,7 +311,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS12.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS12.Text, lblS12.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -323,7 +323,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS13.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS13.Text, lblS13.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -335,7 +335,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS14.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS14.Text, lblS14.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -347,7 +347,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS15.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS15.Text, lblS15.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -359,7 +359,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub lblS16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS16.Click
         tempstring = InputBox("Enter New Name", "Rename Label " & lblS16.Text, lblS16.Text)
         If tempstring <> "" And tempstring.Contains(":") = False Then
             If Len(tempstring) > 10 Then
@@ -394,7 +394,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub BtnCAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCAll.Click
         ' Each assignment raises that slider's ValueChanged handler. With chkInit checked, every
         ' change also calls MoveGroupSliders in channel order 1 to 18.
         sld1.Value = CenterValue(1)
@@ -418,7 +418,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub BtnHomeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnHomeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHomeAll.Click
         ' Every HomeValue entry must lie within its slider's Minimum to Maximum range, or the
         ' assignment throws and the remaining channels are left as they were.
         sld1.Value = HomeValue(1)
@@ -461,7 +461,7 @@ Partial Public Class frmMain
         sV18.Text = HomeValue(18)
     End Sub
 
-    Private Sub BtnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSettings.Click
         ' Channel 1's position is read before the settings form opens and is handed to its slider
         ' afterwards.
         CurrentValue = sld1.Value
@@ -493,6 +493,7 @@ Partial Public Class frmMain
         ' after it move down one place. CurrentCellAddress.Y is -1 when no cell is selected, and
         ' Insert then throws ArgumentOutOfRangeException.
         CodeFlow.Rows.Insert(i)
+        CodeFlow.CurrentCell = CodeFlow.Item(CodeFlow.CurrentCellAddress.X, i + 1)
         CodeFlow.Rows(i).Cells(1).Value = Content
         ' Scrolls so that the newly inserted row is the first one visible.
         CodeFlow.FirstDisplayedScrollingRowIndex = i
@@ -504,21 +505,21 @@ Partial Public Class frmMain
         FileChanged = True
     End Sub
 
-    Private Sub btnDelay_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDelay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelay.Click
         ' Content is the step text that AddContent inserts. If no delay is selected, SelectedItem
         ' is Nothing and the step becomes "DELAY " with no argument.
         Content = "DELAY " & cmbDelay.SelectedItem
         AddContent()
     End Sub
 
-    Private Sub btnGoTo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnGoTo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGoTo.Click
         ' A jump step takes its target from cmbGoto. With nothing selected, the step becomes "GOTO
         ' " with no target.
         Content = "GOTO " & cmbGoto.SelectedItem
         AddContent()
     End Sub
 
-    Private Sub btnSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSpeed.Click
         ' With nothing selected in cmbSpeed, the step becomes "SPEED " with no value.
         Content = "SPEED " & cmbSpeed.SelectedItem
         AddContent()

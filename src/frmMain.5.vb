@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-    Private Sub btnAddMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddMove.Click
         Dim Donotuse(18) As String
         Dim TempStr As String
         If chkIdle1.Checked = True Then
@@ -104,7 +104,7 @@ Partial Public Class frmMain
         AddContent()
     End Sub
 
-    Private Sub btnBeep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBeep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBeep.Click
         Content = "BEEP"
         AddContent()
     End Sub
@@ -150,7 +150,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         Dim SelRowBefore As Integer
         Dim TotalRows As Integer
         SelRowBefore = CodeFlow.CurrentCellAddress.Y
@@ -187,7 +187,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRun.Click
         Dim TempStr As String
         ' A Runspeed of 0 is raised to 1, which gives RunSlowSpeed its largest step of 20.
         If Runspeed = 0 Then Runspeed = 1
@@ -210,7 +210,7 @@ Partial Public Class frmMain
             ' The last grid row is never executed, which is why Run needs more than one row.
             While RunCount < CodeFlow.RowCount - 1
                 If Running = True Then
-                    CodeFlow.Item(0, RunCount).Selected = True
+                    CodeFlow.CurrentCell = CodeFlow.Item(0, RunCount)
                     TempStr = CodeFlow.Item(1, CodeFlow.CurrentCellAddress.Y).Value
                     CodeFlow.Refresh()
                     RunCount += 1
@@ -365,7 +365,7 @@ Partial Public Class frmMain
     ''' Executes only the selected row, without the servo movement wait. HOME and GOTO just move the
     ''' selection, and PAUSE, FUNCTION and unknown rows do nothing.
     ''' </summary>
-    Private Sub CodeFlow_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub CodeFlow_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CodeFlow.CellDoubleClick
 
         Dim TempStr As String
         Dim GotoLine As Integer
@@ -381,14 +381,14 @@ Partial Public Class frmMain
                 Temp = TempStr.Split(" ")
                 DelaY(Temp(1)) '' Read line number Delay time 
             ElseIf TempStr.Contains("HOME") Then
-                CodeFlow.Item(0, 0).Selected = True
+                CodeFlow.CurrentCell = CodeFlow.Item(0, 0)
             ElseIf TempStr.Contains("GOTO") Then
                 Dim Gotos() As String
                 Gotos = TempStr.Split(" ")
                 GotoLine = 0
                 GotoLine = CInt(Gotos(1))
                 ' GotoLine is a zero-based row index, matching the GOTO handling in btnRun.
-                CodeFlow.Item(0, GotoLine).Selected = True
+                CodeFlow.CurrentCell = CodeFlow.Item(0, GotoLine)
             ElseIf TempStr.Contains("SPEED") Then
                 Dim Speed() As String
                 Speed = TempStr.Split(" ")
@@ -533,7 +533,7 @@ Partial Public Class frmMain
         sld18.Value = ReqVal(18)
     End Sub
 
-    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         Running = False
         btnStop.Enabled = False
         btnRun.Enabled = True

@@ -3,7 +3,7 @@ Imports System.Management
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
         If (btnConnect.Text = "Connect") Then
             tmrPortClose.Enabled = 0
             btnConnect.Enabled = 0

@@ -5,7 +5,7 @@ Imports System.Management
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         ' Only a never-saved file with no rows skips the save prompt. Every other case goes
         ' through the FileChanged check.
         If CurrentOpenedorSavedFile = "" And CodeFlow.RowCount = 0 Then
@@ -186,7 +186,7 @@ Partial Public Class frmMain
         Else
             ' RunCount is left at the found row.
             RunCount = SearchPos
-            CodeFlow.Item(0, RunCount).Selected = True
+            CodeFlow.CurrentCell = CodeFlow.Item(0, RunCount)
         End If
 
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class frmMain
             ' The last grid row is never read, and a grid with a single row counts as empty.
             Do While RunCount < CodeFlow.RowCount - 1
                 If Not Running Then Exit Do
-                CodeFlow.Item(0, RunCount).Selected = True
+                CodeFlow.CurrentCell = CodeFlow.Item(0, RunCount)
                 Textstr = CodeFlow.Item(1, CodeFlow.CurrentCellAddress.Y).Value
                 CodeFlow.Refresh()
                 ' Incremented before output, so "Line #" prints RunCount - 1, the zero-based row
@@ -422,7 +422,7 @@ Partial Public Class frmMain
         ' The header text from txtArduinoMain comes first, and only one "}" follows the generated
         ' body, so the header must leave exactly one block open.
         Clipboard.SetText(txtArduinoMain.Text & vbNewLine & TheRhinoCode & vbNewLine & "}", TextDataFormat.Text)
-        CodeFlow.Item(0, 0).Selected = True
+        CodeFlow.CurrentCell = CodeFlow.Item(0, 0)
         MsgBox("Code Generated For Arduino and copied to ClipBoard." & vbNewLine & "Paste it in a new sketch in Arduino Ide for running same sequence as in program.", MsgBoxStyle.Information, "Code Generation Success")
 
 
