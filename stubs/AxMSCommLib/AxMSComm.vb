@@ -17,7 +17,7 @@ Namespace AxMSCommLib
         Private ReadOnly received As New StringBuilder()
         Private writer As FileStream
         Private reader As FileStream
-        Private context As SynchronizationContext
+        Private owner As Control
 
         Public Event OnComm As EventHandler
 
@@ -50,7 +50,7 @@ Namespace AxMSCommLib
                     Dim device As String = Path.Combine(PortFolder, "COM" & CommPort)
                     reader = New FileStream(device, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
                     writer = New FileStream(device, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
-                    context = If(SynchronizationContext.Current, New SynchronizationContext())
+                    owner = If(FindForm(), CType(Me, Control))
                     SyncLock received
                         received.Clear()
                     End SyncLock
@@ -101,7 +101,7 @@ Namespace AxMSCommLib
                             received.Append(Microsoft.VisualBasic.Chr(buffer(i)))
                         Next
                     End SyncLock
-                    context.Post(Sub(s) RaiseEvent OnComm(Me, EventArgs.Empty), Nothing)
+                    owner.BeginInvoke(New Action(Sub() RaiseEvent OnComm(Me, EventArgs.Empty)))
                 Loop
             Catch ex As IOException
                 ' The device went away: nothing more arrives.

@@ -1,0 +1,11 @@
+Public Class Job01StartTests
+    <Fact>
+    Public Sub StartOpensTheFileAndRestoresTheConnectionType()
+        Dim f = Ui.Form
+        Assert.Equal(FormTitle & " : " & Ui.StartFile, Ui.Get(Function(m) m.Text))
+        Assert.Equal("Hip", Ui.Get(Function(m) m.lblS1.Text))
+        Assert.Equal({"BEEP", "DELAY 100", ""}, Ui.Get(Function(m) m.CodeFlow.Rows.Cast(Of DataGridViewRow).Select(Function(r) (r.Cells(1).Value & "").Trim()).ToArray()))
+        Assert.True(Ui.Get(Function(m) m.radioBluetooth.Checked))
+        Assert.Equal({1500, 500, 2500}, Ui.Get(Function(m) {m.sld18.Value, m.sld18.Minimum, m.sld18.Maximum}))
+    End Sub
+End Class
