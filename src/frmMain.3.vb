@@ -29,6 +29,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub frmMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ExitToolStripMenuItem_Click(Nothing, Nothing)
+        ' Every answer but Cancel ends the program there, so the window stays open as after Exit.
+        e.Cancel = True
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
