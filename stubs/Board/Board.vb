@@ -36,8 +36,9 @@ Module Board
                 Dim first As Integer = Take(1000)
                 If first = 170 Then Handle(Take(1000))
             Loop
-        Catch ex As EndOfStreamException
-            Log("input closed")
+        Catch ex As IOException
+            ' The input closed, or the output with it.
+            Log("port closed")
         Finally
             Using map As RegistryKey = Registry.LocalMachine.CreateSubKey(SerialMap)
                 map.DeleteValue(device, False)

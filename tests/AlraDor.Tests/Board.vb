@@ -48,6 +48,6 @@ Friend Class Board
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.Start("kill", "-TERM " & process.Id).WaitForExit()
         process.WaitForExit()
-        Ui.Wait(Function() Log.Contains("input closed"))
+        Ui.Wait(Function() Log.Contains("port closed"))
     End Sub
 End Class
