@@ -34,7 +34,6 @@ Namespace AdditionalForms
             '
             'btnOK
             '
-            Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.btnOK.Location = New System.Drawing.Point(135, 65)
             Me.btnOK.Name = "btnOK"
             Me.btnOK.Size = New System.Drawing.Size(75, 25)

@@ -32,7 +32,7 @@ Namespace AxMSCommLib
 
         Public Property OcxState As AxHost.State
 
-        Public Shared ReadOnly Property PortFolder As String
+        Private Shared ReadOnly Property PortFolder As String
             Get
                 Dim folder As String = Environment.GetEnvironmentVariable("SERVO_PORT_DIR")
                 If String.IsNullOrEmpty(folder) Then folder = "/tmp/servo-ports"
@@ -50,7 +50,7 @@ Namespace AxMSCommLib
                     Dim device As String = Path.Combine(PortFolder, "COM" & CommPort)
                     reader = New FileStream(device, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
                     writer = New FileStream(device, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
-                    owner = If(FindForm(), CType(Me, Control))
+                    owner = FindForm()
                     SyncLock received
                         received.Clear()
                     End SyncLock
