@@ -362,8 +362,8 @@ Public Class frmSettings
         Select Case (ServoIndex)
             Case 0
                 ' Worked example: with the slider at 900, the center is stored as 1000 and the
-                ' message is shown, while the main window's slider still receives 900. With the
-                ' slider at 2300, 2000 is stored.
+                ' message is shown, while the main window's slider still receives 900, kept within
+                ' its own range. With the slider at 2300, 2000 is stored.
                 If sls.Value < 1000 Then
                     GlobalVars.CenterValue(1) = 1000
                     MsgBox("Center value should be between 1000 to 2000")
@@ -374,7 +374,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(1) = sls.Value
                 End If
 
-                frmMain.sld1.Value = sls.Value
+                frmMain.sld1.Value = Math.Min(Math.Max(sls.Value, frmMain.sld1.Minimum), frmMain.sld1.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(1)
 
             Case 1
@@ -388,7 +388,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(2) = sls.Value
                 End If
 
-                frmMain.sld2.Value = sls.Value
+                frmMain.sld2.Value = Math.Min(Math.Max(sls.Value, frmMain.sld2.Minimum), frmMain.sld2.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(2)
             Case 2
                 If sls.Value < 1000 Then
@@ -401,7 +401,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(3) = sls.Value
                 End If
 
-                frmMain.sld3.Value = sls.Value
+                frmMain.sld3.Value = Math.Min(Math.Max(sls.Value, frmMain.sld3.Minimum), frmMain.sld3.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(3)
             Case 3
                 If sls.Value < 1000 Then
@@ -414,7 +414,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(4) = sls.Value
                 End If
 
-                frmMain.sld4.Value = sls.Value
+                frmMain.sld4.Value = Math.Min(Math.Max(sls.Value, frmMain.sld4.Minimum), frmMain.sld4.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(4)
             Case 4
                 If sls.Value < 1000 Then
@@ -427,7 +427,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(5) = sls.Value
                 End If
 
-                frmMain.sld5.Value = sls.Value
+                frmMain.sld5.Value = Math.Min(Math.Max(sls.Value, frmMain.sld5.Minimum), frmMain.sld5.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(5)
             Case 5
                 If sls.Value < 1000 Then
@@ -440,7 +440,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(6) = sls.Value
                 End If
 
-                frmMain.sld6.Value = sls.Value
+                frmMain.sld6.Value = Math.Min(Math.Max(sls.Value, frmMain.sld6.Minimum), frmMain.sld6.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(6)
             Case 6
                 If sls.Value < 1000 Then
@@ -453,7 +453,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(7) = sls.Value
                 End If
 
-                frmMain.sld7.Value = sls.Value
+                frmMain.sld7.Value = Math.Min(Math.Max(sls.Value, frmMain.sld7.Minimum), frmMain.sld7.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(7)
             Case 7
                 If sls.Value < 1000 Then
@@ -466,7 +466,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(8) = sls.Value
                 End If
 
-                frmMain.sld8.Value = sls.Value
+                frmMain.sld8.Value = Math.Min(Math.Max(sls.Value, frmMain.sld8.Minimum), frmMain.sld8.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(8)
             Case 8
                 If sls.Value < 1000 Then
@@ -479,7 +479,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(9) = sls.Value
                 End If
 
-                frmMain.sld9.Value = sls.Value
+                frmMain.sld9.Value = Math.Min(Math.Max(sls.Value, frmMain.sld9.Minimum), frmMain.sld9.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(9)
             Case 9
                 If sls.Value < 1000 Then
@@ -492,7 +492,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(10) = sls.Value
                 End If
 
-                frmMain.sld10.Value = sls.Value
+                frmMain.sld10.Value = Math.Min(Math.Max(sls.Value, frmMain.sld10.Minimum), frmMain.sld10.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(10)
             Case 10
                 If sls.Value < 1000 Then
@@ -505,7 +505,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(11) = sls.Value
                 End If
 
-                frmMain.sld11.Value = sls.Value
+                frmMain.sld11.Value = Math.Min(Math.Max(sls.Value, frmMain.sld11.Minimum), frmMain.sld11.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(11)
             Case 11
                 If sls.Value < 1000 Then
@@ -518,7 +518,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(12) = sls.Value
                 End If
 
-                frmMain.sld12.Value = sls.Value
+                frmMain.sld12.Value = Math.Min(Math.Max(sls.Value, frmMain.sld12.Minimum), frmMain.sld12.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(12)
             Case 12
                 If sls.Value < 1000 Then
@@ -532,7 +532,7 @@ Public Class frmSettings
                 End If
 
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(13)
-                frmMain.sld13.Value = sls.Value
+                frmMain.sld13.Value = Math.Min(Math.Max(sls.Value, frmMain.sld13.Minimum), frmMain.sld13.Maximum)
 
             Case 13
                 If sls.Value < 1000 Then
@@ -545,7 +545,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(14) = sls.Value
                 End If
 
-                frmMain.sld14.Value = sls.Value
+                frmMain.sld14.Value = Math.Min(Math.Max(sls.Value, frmMain.sld14.Minimum), frmMain.sld14.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(14)
             Case 14
                 If sls.Value < 1000 Then
@@ -558,7 +558,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(15) = sls.Value
                 End If
 
-                frmMain.sld15.Value = sls.Value
+                frmMain.sld15.Value = Math.Min(Math.Max(sls.Value, frmMain.sld15.Minimum), frmMain.sld15.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(15)
             Case 15
                 If sls.Value < 1000 Then
@@ -571,7 +571,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(16) = sls.Value
                 End If
 
-                frmMain.sld16.Value = sls.Value
+                frmMain.sld16.Value = Math.Min(Math.Max(sls.Value, frmMain.sld16.Minimum), frmMain.sld16.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(16)
             Case 16
                 If sls.Value < 1000 Then
@@ -584,7 +584,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(17) = sls.Value
                 End If
 
-                frmMain.sld17.Value = sls.Value
+                frmMain.sld17.Value = Math.Min(Math.Max(sls.Value, frmMain.sld17.Minimum), frmMain.sld17.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(17)
             Case 17
                 If sls.Value < 1000 Then
@@ -597,7 +597,7 @@ Public Class frmSettings
                     GlobalVars.CenterValue(18) = sls.Value
                 End If
 
-                frmMain.sld18.Value = sls.Value
+                frmMain.sld18.Value = Math.Min(Math.Max(sls.Value, frmMain.sld18.Minimum), frmMain.sld18.Maximum)
                 lblCent.Text = "Center Position : " & GlobalVars.CenterValue(18)
         End Select
         ' btnCent is usable only while the center is 1500, and btnRstOffset only while it is not.
@@ -624,76 +624,76 @@ Public Class frmSettings
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
         Select Case (ServoIndex)
             Case 0
-                GlobalVars.HomeValue(1) = sls.Value
-                frmMain.sld1.Value = sls.Value
+                GlobalVars.HomeValue(1) = Math.Min(Math.Max(sls.Value, frmMain.sld1.Minimum), frmMain.sld1.Maximum)
+                frmMain.sld1.Value = GlobalVars.HomeValue(1)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(1)
             Case 1
-                GlobalVars.HomeValue(2) = sls.Value
-                frmMain.sld2.Value = sls.Value
+                GlobalVars.HomeValue(2) = Math.Min(Math.Max(sls.Value, frmMain.sld2.Minimum), frmMain.sld2.Maximum)
+                frmMain.sld2.Value = GlobalVars.HomeValue(2)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(2)
             Case 2
-                GlobalVars.HomeValue(3) = sls.Value
-                frmMain.sld3.Value = sls.Value
+                GlobalVars.HomeValue(3) = Math.Min(Math.Max(sls.Value, frmMain.sld3.Minimum), frmMain.sld3.Maximum)
+                frmMain.sld3.Value = GlobalVars.HomeValue(3)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(3)
             Case 3
-                GlobalVars.HomeValue(4) = sls.Value
-                frmMain.sld4.Value = sls.Value
+                GlobalVars.HomeValue(4) = Math.Min(Math.Max(sls.Value, frmMain.sld4.Minimum), frmMain.sld4.Maximum)
+                frmMain.sld4.Value = GlobalVars.HomeValue(4)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(4)
             Case 4
-                GlobalVars.HomeValue(5) = sls.Value
-                frmMain.sld5.Value = sls.Value
+                GlobalVars.HomeValue(5) = Math.Min(Math.Max(sls.Value, frmMain.sld5.Minimum), frmMain.sld5.Maximum)
+                frmMain.sld5.Value = GlobalVars.HomeValue(5)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(5)
             Case 5
-                GlobalVars.HomeValue(6) = sls.Value
-                frmMain.sld6.Value = sls.Value
+                GlobalVars.HomeValue(6) = Math.Min(Math.Max(sls.Value, frmMain.sld6.Minimum), frmMain.sld6.Maximum)
+                frmMain.sld6.Value = GlobalVars.HomeValue(6)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(6)
             Case 6
-                GlobalVars.HomeValue(7) = sls.Value
-                frmMain.sld7.Value = sls.Value
+                GlobalVars.HomeValue(7) = Math.Min(Math.Max(sls.Value, frmMain.sld7.Minimum), frmMain.sld7.Maximum)
+                frmMain.sld7.Value = GlobalVars.HomeValue(7)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(7)
             Case 7
-                GlobalVars.HomeValue(8) = sls.Value
-                frmMain.sld8.Value = sls.Value
+                GlobalVars.HomeValue(8) = Math.Min(Math.Max(sls.Value, frmMain.sld8.Minimum), frmMain.sld8.Maximum)
+                frmMain.sld8.Value = GlobalVars.HomeValue(8)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(8)
             Case 8
-                GlobalVars.HomeValue(9) = sls.Value
-                frmMain.sld9.Value = sls.Value
+                GlobalVars.HomeValue(9) = Math.Min(Math.Max(sls.Value, frmMain.sld9.Minimum), frmMain.sld9.Maximum)
+                frmMain.sld9.Value = GlobalVars.HomeValue(9)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(9)
             Case 9
-                GlobalVars.HomeValue(10) = sls.Value
-                frmMain.sld10.Value = sls.Value
+                GlobalVars.HomeValue(10) = Math.Min(Math.Max(sls.Value, frmMain.sld10.Minimum), frmMain.sld10.Maximum)
+                frmMain.sld10.Value = GlobalVars.HomeValue(10)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(10)
             Case 10
-                GlobalVars.HomeValue(11) = sls.Value
-                frmMain.sld11.Value = sls.Value
+                GlobalVars.HomeValue(11) = Math.Min(Math.Max(sls.Value, frmMain.sld11.Minimum), frmMain.sld11.Maximum)
+                frmMain.sld11.Value = GlobalVars.HomeValue(11)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(11)
             Case 11
-                GlobalVars.HomeValue(12) = sls.Value
-                frmMain.sld12.Value = sls.Value
+                GlobalVars.HomeValue(12) = Math.Min(Math.Max(sls.Value, frmMain.sld12.Minimum), frmMain.sld12.Maximum)
+                frmMain.sld12.Value = GlobalVars.HomeValue(12)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(12)
             Case 12
-                GlobalVars.HomeValue(13) = sls.Value
+                GlobalVars.HomeValue(13) = Math.Min(Math.Max(sls.Value, frmMain.sld13.Minimum), frmMain.sld13.Maximum)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(13)
-                frmMain.sld13.Value = sls.Value
+                frmMain.sld13.Value = GlobalVars.HomeValue(13)
             Case 13
-                GlobalVars.HomeValue(14) = sls.Value
-                frmMain.sld14.Value = sls.Value
+                GlobalVars.HomeValue(14) = Math.Min(Math.Max(sls.Value, frmMain.sld14.Minimum), frmMain.sld14.Maximum)
+                frmMain.sld14.Value = GlobalVars.HomeValue(14)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(14)
             Case 14
-                GlobalVars.HomeValue(15) = sls.Value
-                frmMain.sld15.Value = sls.Value
+                GlobalVars.HomeValue(15) = Math.Min(Math.Max(sls.Value, frmMain.sld15.Minimum), frmMain.sld15.Maximum)
+                frmMain.sld15.Value = GlobalVars.HomeValue(15)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(15)
             Case 15
-                GlobalVars.HomeValue(16) = sls.Value
-                frmMain.sld16.Value = sls.Value
+                GlobalVars.HomeValue(16) = Math.Min(Math.Max(sls.Value, frmMain.sld16.Minimum), frmMain.sld16.Maximum)
+                frmMain.sld16.Value = GlobalVars.HomeValue(16)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(16)
             Case 16
-                GlobalVars.HomeValue(17) = sls.Value
-                frmMain.sld17.Value = sls.Value
+                GlobalVars.HomeValue(17) = Math.Min(Math.Max(sls.Value, frmMain.sld17.Minimum), frmMain.sld17.Maximum)
+                frmMain.sld17.Value = GlobalVars.HomeValue(17)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(17)
             Case 17
-                GlobalVars.HomeValue(18) = sls.Value
-                frmMain.sld18.Value = sls.Value
+                GlobalVars.HomeValue(18) = Math.Min(Math.Max(sls.Value, frmMain.sld18.Minimum), frmMain.sld18.Maximum)
+                frmMain.sld18.Value = GlobalVars.HomeValue(18)
                 lblHome.Text = "Home Position : " & GlobalVars.HomeValue(18)
         End Select
         GlobalVars.FileChanged = True
@@ -871,78 +871,77 @@ Public Class frmSettings
         Select Case (ServoIndex)
             Case 0
                 ' This guard keeps the assignment inside the main slider's range, since
-                ' TrackBar.Value throws outside Minimum to Maximum. The lower bound is exclusive:
-                ' with Minimum 500, a value of 500 is not copied.
-                If sls.Value <= frmMain.sld1.Maximum And sls.Value > frmMain.sld1.Minimum Then
+                ' TrackBar.Value throws outside Minimum to Maximum.
+                If sls.Value <= frmMain.sld1.Maximum And sls.Value >= frmMain.sld1.Minimum Then
                     frmMain.sld1.Value = sls.Value
                 End If
             Case 1
-                If sls.Value <= frmMain.sld2.Maximum And sls.Value > frmMain.sld2.Minimum Then
+                If sls.Value <= frmMain.sld2.Maximum And sls.Value >= frmMain.sld2.Minimum Then
                     frmMain.sld2.Value = sls.Value
                 End If
             Case 2
-                If sls.Value <= frmMain.sld3.Maximum And sls.Value > frmMain.sld3.Minimum Then
+                If sls.Value <= frmMain.sld3.Maximum And sls.Value >= frmMain.sld3.Minimum Then
                     frmMain.sld3.Value = sls.Value
                 End If
             Case 3
-                If sls.Value <= frmMain.sld4.Maximum And sls.Value > frmMain.sld4.Minimum Then
+                If sls.Value <= frmMain.sld4.Maximum And sls.Value >= frmMain.sld4.Minimum Then
                     frmMain.sld4.Value = sls.Value
                 End If
             Case 4
-                If sls.Value <= frmMain.sld5.Maximum And sls.Value > frmMain.sld5.Minimum Then
+                If sls.Value <= frmMain.sld5.Maximum And sls.Value >= frmMain.sld5.Minimum Then
                     frmMain.sld5.Value = sls.Value
                 End If
             Case 5
-                If sls.Value <= frmMain.sld6.Maximum And sls.Value > frmMain.sld6.Minimum Then
+                If sls.Value <= frmMain.sld6.Maximum And sls.Value >= frmMain.sld6.Minimum Then
                     frmMain.sld6.Value = sls.Value
                 End If
             Case 6
-                If sls.Value <= frmMain.sld7.Maximum And sls.Value > frmMain.sld7.Minimum Then
+                If sls.Value <= frmMain.sld7.Maximum And sls.Value >= frmMain.sld7.Minimum Then
                     frmMain.sld7.Value = sls.Value
                 End If
             Case 7
-                If sls.Value <= frmMain.sld8.Maximum And sls.Value > frmMain.sld8.Minimum Then
+                If sls.Value <= frmMain.sld8.Maximum And sls.Value >= frmMain.sld8.Minimum Then
                     frmMain.sld8.Value = sls.Value
                 End If
             Case 8
-                If sls.Value <= frmMain.sld9.Maximum And sls.Value > frmMain.sld9.Minimum Then
+                If sls.Value <= frmMain.sld9.Maximum And sls.Value >= frmMain.sld9.Minimum Then
                     frmMain.sld9.Value = sls.Value
                 End If
             Case 9
-                If sls.Value <= frmMain.sld10.Maximum And sls.Value > frmMain.sld10.Minimum Then
+                If sls.Value <= frmMain.sld10.Maximum And sls.Value >= frmMain.sld10.Minimum Then
                     frmMain.sld10.Value = sls.Value
                 End If
             Case 10
-                If sls.Value <= frmMain.sld11.Maximum And sls.Value > frmMain.sld11.Minimum Then
+                If sls.Value <= frmMain.sld11.Maximum And sls.Value >= frmMain.sld11.Minimum Then
                     frmMain.sld11.Value = sls.Value
                 End If
             Case 11
-                If sls.Value <= frmMain.sld12.Maximum And sls.Value > frmMain.sld12.Minimum Then
+                If sls.Value <= frmMain.sld12.Maximum And sls.Value >= frmMain.sld12.Minimum Then
                     frmMain.sld12.Value = sls.Value
                 End If
             Case 12
-                If sls.Value <= frmMain.sld13.Maximum And sls.Value > frmMain.sld13.Minimum Then
+                If sls.Value <= frmMain.sld13.Maximum And sls.Value >= frmMain.sld13.Minimum Then
                     frmMain.sld13.Value = sls.Value
                 End If
 
             Case 13
-                If sls.Value <= frmMain.sld14.Maximum And sls.Value > frmMain.sld14.Minimum Then
+                If sls.Value <= frmMain.sld14.Maximum And sls.Value >= frmMain.sld14.Minimum Then
                     frmMain.sld14.Value = sls.Value
                 End If
             Case 14
-                If sls.Value <= frmMain.sld15.Maximum And sls.Value > frmMain.sld15.Minimum Then
+                If sls.Value <= frmMain.sld15.Maximum And sls.Value >= frmMain.sld15.Minimum Then
                     frmMain.sld15.Value = sls.Value
                 End If
             Case 15
-                If sls.Value <= frmMain.sld16.Maximum And sls.Value > frmMain.sld16.Minimum Then
+                If sls.Value <= frmMain.sld16.Maximum And sls.Value >= frmMain.sld16.Minimum Then
                     frmMain.sld16.Value = sls.Value
                 End If
             Case 16
-                If sls.Value <= frmMain.sld17.Maximum And sls.Value > frmMain.sld17.Minimum Then
+                If sls.Value <= frmMain.sld17.Maximum And sls.Value >= frmMain.sld17.Minimum Then
                     frmMain.sld17.Value = sls.Value
                 End If
             Case 17
-                If sls.Value <= frmMain.sld18.Maximum And sls.Value > frmMain.sld18.Minimum Then
+                If sls.Value <= frmMain.sld18.Maximum And sls.Value >= frmMain.sld18.Minimum Then
                     frmMain.sld18.Value = sls.Value
                 End If
         End Select
@@ -963,6 +962,7 @@ Public Class frmSettings
         ' range.
         sls.Value = 1500
         GlobalVars.SendState = 33
+        GlobalVars.FileChanged = True
     End Sub
 
     ''' <summary>
@@ -999,9 +999,9 @@ Public Class frmSettings
             For ServoIndex = 1 To 18
                 GlobalVars.Group(ServoIndex) = 0
             Next ServoIndex
+            'select the Item Index to 0
+            cmbGroup.SelectedIndex = 0
         End If
-        'select the Item Index to 0
-        cmbGroup.SelectedIndex = 0
     End Sub
 
 

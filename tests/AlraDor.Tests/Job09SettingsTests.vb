@@ -17,16 +17,31 @@ Public Class Job09SettingsTests
                   Ui.Click(s.btnMax)
                   s.sls.Value = 800
                   Ui.Click(s.btnMin)
-                  s.ComboServo.SelectedIndex = 1
-                  s.sls.Value = 2300
+                  s.sls.Value = 2400
+                  Ui.Click(s.btnHome)
+                  s.sls.Value = 700
               End Sub)
         Assert.Equal({2200, 800, 2200, 800}, Ui.Get(Function(m) {MaxValue(1), MinValue(1), m.sld1.Maximum, m.sld1.Minimum}))
+        ' Home and Center from outside the servo's range keep the main slider inside it.
         Dim pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnCent))
         Assert.Equal("Center value should be between 1000 to 2000", Ui.Reply(DialogResult.OK))
         Ui.Finish(pending)
+        Assert.Equal({2200, 1000}, {HomeValue(1), CenterValue(1)})
+
+        Ui.Do(Sub(m)
+                  Ui.Settings().ComboServo.SelectedIndex = 1
+                  Ui.Settings().sls.Value = 2300
+              End Sub)
+        pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnCent))
+        Assert.Equal("Center value should be between 1000 to 2000", Ui.Reply(DialogResult.OK))
+        Ui.Finish(pending)
         Assert.Equal({"2000", "Center Position : 2000"}, Ui.Get(Function(m) {CStr(CenterValue(2)), Ui.Settings().lblCent.Text}))
-        Ui.Do(Sub(m) Ui.Click(Ui.Settings().btnRstOffset))
+        Ui.Do(Sub(m)
+                  FileChanged = False ' as after saving
+                  Ui.Click(Ui.Settings().btnRstOffset)
+              End Sub)
         Assert.Equal(1500, CenterValue(2))
+        Assert.True(FileChanged)
 
         pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnReset))
         Ui.Reply(DialogResult.Yes)
@@ -63,6 +78,10 @@ Public Class Job09SettingsTests
         Dim pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnShowGroups))
         Assert.Contains("Group 4 - 2,3" & vbCrLf, Ui.Reply(DialogResult.OK))
         Ui.Finish(pending)
+        pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnClrGroups))
+        Ui.Reply(DialogResult.No)
+        Ui.Finish(pending)
+        Assert.Equal({4, 4}, {CInt(Group(2)), CInt(Group(3))})
         pending = Ui.Begin(Sub(m) Ui.Click(Ui.Settings().btnClrGroups))
         Ui.Reply(DialogResult.Yes)
         Ui.Finish(pending)
