@@ -29,7 +29,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub frmMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ExitToolStripMenuItem_Click(Nothing, Nothing)
-        ' Every answer but Cancel ends the program there, so the window stays open as after Exit.
+        ' Exit ends the program unless the answer is Cancel or the save did not happen, so the
+        ' window stays open as after Exit.
         e.Cancel = True
     End Sub
 
@@ -76,13 +77,12 @@ Partial Public Class frmMain
         ConTypeFileName = Application.StartupPath + "\contype.conf"
 
         If Not (IO.File.Exists(ConTypeFileName)) Then
-            ' Once run, On Error Resume Next stays in force for the rest of Load, so on runs where
-            ' the file was missing, later failing statements here are skipped silently.
             On Error Resume Next
 
             ' A missing or unwritable file still leads to USB, because GetLastConType falls back
             ' to USB.
             SaveTextToFile("USB", ConTypeFileName, "")
+            On Error GoTo 0
 
         End If
 
@@ -212,9 +212,7 @@ Partial Public Class frmMain
                 If Group(i) = Group(Slider) And Group(i) > 0 Then
                     Select Case i
                         Case 1
-                            ' The lower bound is strict: a value equal to the slider's Minimum is
-                            ' not copied to group members.
-                            If (sldValue <= sld1.Maximum And sldValue > sld1.Minimum) Then
+                            If (sldValue <= sld1.Maximum And sldValue >= sld1.Minimum) Then
                                 ' Setting Value raises that slider's own ValueChanged, which calls
                                 ' back here; TrackBar raises ValueChanged only on an actual
                                 ' change, so the cascade ends once every member holds the same
@@ -222,71 +220,71 @@ Partial Public Class frmMain
                                 sld1.Value = sldValue
                             End If
                         Case 2
-                            If (sldValue <= sld2.Maximum And sldValue > sld2.Minimum) Then
+                            If (sldValue <= sld2.Maximum And sldValue >= sld2.Minimum) Then
                                 sld2.Value = sldValue
                             End If
                         Case 3
-                            If (sldValue <= sld3.Maximum And sldValue > sld3.Minimum) Then
+                            If (sldValue <= sld3.Maximum And sldValue >= sld3.Minimum) Then
                                 sld3.Value = sldValue
                             End If
                         Case 4
-                            If (sldValue <= sld4.Maximum And sldValue > sld4.Minimum) Then
+                            If (sldValue <= sld4.Maximum And sldValue >= sld4.Minimum) Then
                                 sld4.Value = sldValue
                             End If
                         Case 5
-                            If (sldValue <= sld5.Maximum And sldValue > sld5.Minimum) Then
+                            If (sldValue <= sld5.Maximum And sldValue >= sld5.Minimum) Then
                                 sld5.Value = sldValue
                             End If
                         Case 6
-                            If (sldValue <= sld6.Maximum And sldValue > sld6.Minimum) Then
+                            If (sldValue <= sld6.Maximum And sldValue >= sld6.Minimum) Then
                                 sld6.Value = sldValue
                             End If
                         Case 7
-                            If (sldValue <= sld7.Maximum And sldValue > sld7.Minimum) Then
+                            If (sldValue <= sld7.Maximum And sldValue >= sld7.Minimum) Then
                                 sld7.Value = sldValue
                             End If
                         Case 8
-                            If (sldValue <= sld8.Maximum And sldValue > sld8.Minimum) Then
+                            If (sldValue <= sld8.Maximum And sldValue >= sld8.Minimum) Then
                                 sld8.Value = sldValue
                             End If
                         Case 9
-                            If (sldValue <= sld9.Maximum And sldValue > sld9.Minimum) Then
+                            If (sldValue <= sld9.Maximum And sldValue >= sld9.Minimum) Then
                                 sld9.Value = sldValue
                             End If
                         Case 10
-                            If (sldValue <= sld10.Maximum And sldValue > sld10.Minimum) Then
+                            If (sldValue <= sld10.Maximum And sldValue >= sld10.Minimum) Then
                                 sld10.Value = sldValue
                             End If
                         Case 11
-                            If (sldValue <= sld11.Maximum And sldValue > sld11.Minimum) Then
+                            If (sldValue <= sld11.Maximum And sldValue >= sld11.Minimum) Then
                                 sld11.Value = sldValue
                             End If
                         Case 12
-                            If (sldValue <= sld12.Maximum And sldValue > sld12.Minimum) Then
+                            If (sldValue <= sld12.Maximum And sldValue >= sld12.Minimum) Then
                                 sld12.Value = sldValue
                             End If
                         Case 13
-                            If (sldValue <= sld13.Maximum And sldValue > sld13.Minimum) Then
+                            If (sldValue <= sld13.Maximum And sldValue >= sld13.Minimum) Then
                                 sld13.Value = sldValue
                             End If
                         Case 14
-                            If (sldValue <= sld14.Maximum And sldValue > sld14.Minimum) Then
+                            If (sldValue <= sld14.Maximum And sldValue >= sld14.Minimum) Then
                                 sld14.Value = sldValue
                             End If
                         Case 15
-                            If (sldValue <= sld15.Maximum And sldValue > sld15.Minimum) Then
+                            If (sldValue <= sld15.Maximum And sldValue >= sld15.Minimum) Then
                                 sld15.Value = sldValue
                             End If
                         Case 16
-                            If (sldValue <= sld16.Maximum And sldValue > sld16.Minimum) Then
+                            If (sldValue <= sld16.Maximum And sldValue >= sld16.Minimum) Then
                                 sld16.Value = sldValue
                             End If
                         Case 17
-                            If (sldValue <= sld17.Maximum And sldValue > sld17.Minimum) Then
+                            If (sldValue <= sld17.Maximum And sldValue >= sld17.Minimum) Then
                                 sld17.Value = sldValue
                             End If
                         Case 18
-                            If (sldValue <= sld18.Maximum And sldValue > sld18.Minimum) Then
+                            If (sldValue <= sld18.Maximum And sldValue >= sld18.Minimum) Then
                                 sld18.Value = sldValue
                             End If
                     End Select

@@ -117,7 +117,7 @@ Partial Public Class frmMain
             End If
         ElseIf RadioManualCOmPort.Checked Then
             SetLastConType("Manual")
-            CommPort = cmbComPorts.SelectedItem.ToString
+            CommPort = cmbComPorts.Text
         End If
 
         SetRegComFlag = 1
@@ -249,29 +249,33 @@ Partial Public Class frmMain
         Dim str() As String
         If Len(x) > 230 Then
             str = x.Split(vbLf)
-            If str(0).Contains("Max:") = False Then
+            If UBound(str) < 7 Then
+                MsgBox("Invalid or corrupted file.")
+                Exit Sub
+            End If
+            If str(0).Contains("Max:") = False Or UBound(str(0).Split(" ")) < 18 Then
                 valid = False
             End If
-            If str(1).Contains("Min:") = False Then
+            If str(1).Contains("Min:") = False Or UBound(str(1).Split(" ")) < 18 Then
                 valid = False
 
             End If
-            If str(2).Contains("Cen:") = False Then
+            If str(2).Contains("Cen:") = False Or UBound(str(2).Split(" ")) < 18 Then
                 valid = False
             End If
-            If str(3).Contains("Hom:") = False Then
+            If str(3).Contains("Hom:") = False Or UBound(str(3).Split(" ")) < 18 Then
                 valid = False
             End If
-            If str(4).Contains("Dir:") = False Then
+            If str(4).Contains("Dir:") = False Or UBound(str(4).Split(" ")) < 18 Then
                 valid = False
             End If
-            If str(5).Contains("Lab:") = False Then
+            If str(5).Contains("Lab:") = False Or UBound(str(5).Split(":")) < 18 Then
                 valid = False
             End If
             If str(6).Contains("Prm:") = False Then
                 valid = False
             End If
-            If str(7).Contains("Grp:") = False Then
+            If str(7).Contains("Grp:") = False Or UBound(str(7).Split(" ")) < 18 Then
                 valid = False
             End If
 
@@ -350,6 +354,7 @@ Partial Public Class frmMain
                     chkLoop.CheckState = Val(str7(3))
                     chkStLine.CheckState = Val(str7(4))
                     chkControllerDelay.CheckState = Val(str7(5))
+                    On Error GoTo 0
                 ElseIf (Mid(line, 1, 4) = "Grp:") Then
                     str8 = line.Split(" ")
                     For i As Integer = 1 To 18
@@ -522,15 +527,13 @@ Partial Public Class frmMain
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
 
 
-        If CM1.PortOpen Then
-            CM1.PortOpen = False
-        End If
         If FileChanged Then
             Dim selection As Integer
             selection = MsgBox("Contents of program or settings are modified, Do you want to save current file first?", MsgBoxStyle.YesNoCancel, "Program Contents Changed !!!")
             Select Case selection
                 Case MsgBoxResult.Yes
                     SaveToolStripMenuItem_Click(Nothing, Nothing)
+                    If FileChanged Then Exit Sub
                     End
                 Case MsgBoxResult.No
                     End
@@ -539,6 +542,9 @@ Partial Public Class frmMain
                     ToolStripStatusLabel1.Text = "Nothing Changed"
                     Exit Sub
             End Select
+        End If
+        If CM1.PortOpen Then
+            CM1.PortOpen = False
         End If
         End
     End Sub

@@ -42,10 +42,11 @@ Partial Public Class frmMain
 
             If FileChanged = True Then
                 Dim result As Integer = MsgBox(("Contents of program or settings are modified, Do you want to save current file first?"), MsgBoxStyle.YesNoCancel, "Program Contents Changed !!!")
-                ' The contents are cleared after the save call whatever that call did.
+                ' The contents are cleared only once the save has succeeded.
                 If result = MsgBoxResult.Yes Then
                     'User chose Yes.
                     SaveToolStripMenuItem_Click(Nothing, Nothing) 'Save...
+                    If FileChanged Then Exit Sub
 
                     CodeFlow.Rows.Clear()        'Delete All Contents
                     btnResetLabels_Click(Nothing, Nothing)
@@ -65,6 +66,7 @@ Partial Public Class frmMain
                     frmSettings.ComboServo.SelectedIndex = 0
 
                     FileChanged = False
+                    CurrentOpenedorSavedFile = ""
                     Me.Text = FormTitle
 
                 ElseIf result = MsgBoxResult.No Then
@@ -87,6 +89,7 @@ Partial Public Class frmMain
                     frmSettings.ComboServo.SelectedIndex = 0
 
                     FileChanged = False
+                    CurrentOpenedorSavedFile = ""
                     Me.Text = FormTitle
                 ElseIf result = MsgBoxResult.Cancel Then
                     'User chose Cancel.
@@ -112,6 +115,7 @@ Partial Public Class frmMain
                 frmSettings.ComboServo.SelectedIndex = 0
 
                 FileChanged = False
+                CurrentOpenedorSavedFile = ""
                 Me.Text = FormTitle
 
             End If

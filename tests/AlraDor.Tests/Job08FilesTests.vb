@@ -69,6 +69,16 @@ Public Class Job08FilesTests
             Assert.True(Ui.Get(Function(m) m.Visible))
         Next
 
+        ' After New no file is current, so saving first asks for a name; cancelling that keeps everything.
+        For Each leave As Action(Of frmMain) In {Sub(m As frmMain) m.NewToolStripMenuItem.PerformClick(), Sub(m As frmMain) m.ExitToolStripMenuItem.PerformClick()}
+            pending = Ui.Begin(leave)
+            Assert.Equal(Question, Ui.Reply(DialogResult.Yes))
+            Ui.ChooseFile(Ui.Get(Function(m) m.SaveDlg), Nothing)
+            Ui.Finish(pending)
+            Assert.Equal({"BEEP", ""}, Ui.Rows())
+            Assert.True(Ui.Get(Function(m) m.Visible))
+        Next
+
         pending = Ui.Begin(Sub(m) m.NewToolStripMenuItem.PerformClick())
         Assert.Equal(Question, Ui.Reply(DialogResult.No))
         Ui.Finish(pending)

@@ -119,6 +119,13 @@ Public Class Job12ConnectTests
             Connect(6)
             Assert.Equal("Manual", ConnectionType())
             Disconnect()
+            ' A port typed into the box, where none is listed.
+            Ui.Do(Sub(m)
+                      m.cmbComPorts.Items.Clear()
+                      m.cmbComPorts.Text = "COM6"
+                  End Sub)
+            Connect(6)
+            Disconnect()
         End Using
     End Sub
 End Class
