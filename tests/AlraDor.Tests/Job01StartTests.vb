@@ -1,8 +1,8 @@
 Public Class Job01StartTests
     <Fact>
     Public Sub StartOpensTheFileAndRestoresTheConnectionType()
-        Dim f = Ui.Form
-        Assert.Equal(FormTitle & " : " & Ui.StartFile, Ui.Get(Function(m) m.Text))
+        ' GlobalVars is first read on the window's thread, where its initializer makes the main window.
+        Assert.Equal(Ui.Get(Function(m) FormTitle & " : " & Ui.StartFile), Ui.Get(Function(m) m.Text))
         Assert.Equal("Hip", Ui.Get(Function(m) m.lblS1.Text))
         Assert.Equal({"BEEP", "DELAY 100", ""}, Ui.Get(Function(m) m.CodeFlow.Rows.Cast(Of DataGridViewRow).Select(Function(r) (r.Cells(1).Value & "").Trim()).ToArray()))
         Assert.True(Ui.Get(Function(m) m.radioBluetooth.Checked))
