@@ -6,7 +6,6 @@ Imports System.ComponentModel
 Imports System.IO
 Imports System.Text
 Imports System.Threading
-Imports System.Windows.Forms
 
 Namespace AxMSCommLib
 
@@ -71,7 +70,7 @@ Namespace AxMSCommLib
                 Dim text As String = CStr(value)
                 Dim bytes(text.Length - 1) As Byte
                 For i As Integer = 0 To text.Length - 1
-                    bytes(i) = CByte(Microsoft.VisualBasic.Asc(text(i)) And 255)
+                    bytes(i) = CByte(Asc(text(i)) And 255)
                 Next
                 writer.Write(bytes, 0, bytes.Length)
                 writer.Flush()
@@ -98,7 +97,7 @@ Namespace AxMSCommLib
                     If count <= 0 OrElse stream IsNot reader Then Exit Do
                     SyncLock received
                         For i As Integer = 0 To count - 1
-                            received.Append(Microsoft.VisualBasic.Chr(buffer(i)))
+                            received.Append(Chr(buffer(i)))
                         Next
                     End SyncLock
                     owner.BeginInvoke(New Action(Sub() RaiseEvent OnComm(Me, EventArgs.Empty)))

@@ -80,7 +80,7 @@ Public Class Job05RunSequenceTests
                   m.chkDefDly.Checked = True
                   m.cmbDefDelay.SelectedIndex = 6
               End Sub)
-        Dim timer = Diagnostics.Stopwatch.StartNew()
+        Dim timer = Stopwatch.StartNew()
         Dim pending = Ui.Begin(Sub(m) Ui.Click(m.btnRun))
         Ui.Wait(Function() Ui.CurrentRow() = 1)
         Ui.Wait(Function() Ui.CurrentRow() = 0)

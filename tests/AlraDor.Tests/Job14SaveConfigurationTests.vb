@@ -30,7 +30,7 @@ Public Class Job14SaveConfigurationTests
                       Ui.Click(m.btnSpeed)
                       Job05RunSequenceTests.AddMove(m, 1300, 1400)
                   End Sub)
-            Dim timer = Diagnostics.Stopwatch.StartNew()
+            Dim timer = Stopwatch.StartNew()
             Ui.Do(Sub(m) Ui.Click(m.btnRun))
             ' The move waited for the board's "X", not for the 15 s timer.
             Assert.True(timer.ElapsedMilliseconds < 10000, timer.ElapsedMilliseconds & " ms")
