@@ -11,14 +11,14 @@ Module GlobalVars
     ''' Holds a servo's group number, where 0 means ungrouped. ShowGroups lists groups 1 to 9 only.
     ''' </summary>
     Public Group(18) As Byte
-    Public ByTes() As Byte
-    Public SuperStRing, ConvertedStRing, Str As String
+    Public Bytes() As Byte
+    Public SuperString, ConvertedString, Str As String
     Public CommPort As String
-    Public AdDRess, PagEs As Integer
+    Public Address, Pages As Integer
     Public tempstring As String
-    Public Got, CoMin, sTrIn, StrFinal As String
+    Public Got, ComIn, StrIn, StrFinal As String
     Public CommPortsList() As String
-    Public TryCOmPort As String
+    Public TryComPort As String
     Public ErrorCon As Boolean
     Public PageSize As Integer
     Public ProgramFurthur As Boolean
@@ -34,7 +34,7 @@ Module GlobalVars
     Public RichColumn As Double
     Public NewAdd As String
     Public mainOffcetErrorLine As Integer
-    Public ErrorOrsuccess As Boolean
+    Public ErrorOrSuccess As Boolean
     Public EventMsg As String
     ''' <summary>
     ''' Reads the string from its rightmost character, which has weight 1, the next weight 2, and so

@@ -25,7 +25,7 @@ Partial Public Class frmMain
         CommPortsList = CommPort.Split(",")
 
         For Each x In CommPortsList
-            TryCOmPort = x
+            TryComPort = x
             ConStat = False
             If CM1.PortOpen = True Then
                 CM1.PortOpen = False
@@ -34,14 +34,14 @@ Partial Public Class frmMain
             CM1.CommPort = ExtractNumber(x)
             lblStatus.Text = ""
             lblStatus.Refresh()
-            DelaY(100)
+            Delay(100)
             lblStatus.Text = "Trying COM" & CM1.CommPort
             ToolStripStatusLabel1.Text = lblStatus.Text
             lblStatus.Refresh()
             CM1.InBufferSize = 0
             CM1.InBufferSize = 1024
             CM1.PortOpen = True
-            DelaY(100)
+            Delay(100)
 
             If CM1.PortOpen Then
 
@@ -52,7 +52,7 @@ Partial Public Class frmMain
                 CM1.InBufferSize = 1024
                 Dim k As Integer
                 For k = 1 To 3
-                    DelaY(1000)
+                    Delay(1000)
                     If ConStat Then
                         SendFlag = 1
                         Pic2Green.Visible = True
@@ -80,7 +80,7 @@ Partial Public Class frmMain
                 lblStatus.Text = "Disconnected"
                 ToolStripStatusLabel1.Text = lblStatus.Text
             End If
-            Call DelaY(500)
+            Call Delay(500)
         Next
 
         btnConnect.Enabled = True
@@ -115,7 +115,7 @@ Partial Public Class frmMain
                 MsgBox("No Bluetooth Devices Detected.")
                 Exit Sub
             End If
-        ElseIf RadioManualCOmPort.Checked Then
+        ElseIf RadioManualComPort.Checked Then
             SetLastConType("Manual")
             CommPort = cmbComPorts.Text
         End If
@@ -128,18 +128,18 @@ Partial Public Class frmMain
                 CM1.PortOpen = False
             End If
 
-            DelaY(20)
+            Delay(20)
             CM1.CommPort = ExtractNumber(CommPort)
 
             ConStat = False
             lblStatus.Text = ""
             lblStatus.Refresh()
-            DelaY(100)
+            Delay(100)
             lblStatus.Text = "Trying COM" & CM1.CommPort
             lblStatus.Refresh()
             ToolStripStatusLabel1.Text = lblStatus.Text
             CM1.PortOpen = True
-            DelaY(100)
+            Delay(100)
 
             If CM1.PortOpen Then
                 On Error Resume Next
@@ -150,7 +150,7 @@ Partial Public Class frmMain
                 CM1.InBufferSize = 1024
                 Dim k As Integer
                 For k = 1 To 3
-                    DelaY(3600)
+                    Delay(3600)
                     If ConStat Then
                         SendFlag = 1
                         Pic2Green.Visible = True

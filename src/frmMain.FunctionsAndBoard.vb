@@ -248,7 +248,7 @@ Partial Public Class frmMain
         chkIdle18.Checked = False
     End Sub
 
-    Private Sub cmdOpenFIle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenFIle.Click
+    Private Sub cmdOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenFile.Click
         OpenToolStripMenuItem_Click(Nothing, Nothing)
     End Sub
 
@@ -277,7 +277,7 @@ Partial Public Class frmMain
             Dim result As Integer = MsgBox(("A device is connected to software, Do you want to disconnect it now?"), MsgBoxStyle.YesNoCancel, "Connected Device Detected")
             If result = MsgBoxResult.Yes Then
                 btnConnect_Click(Nothing, Nothing)
-                DelaY(2000)
+                Delay(2000)
             ElseIf result = MsgBoxResult.No Then
                 Exit Sub
             ElseIf result = MsgBoxResult.Cancel Then
@@ -434,12 +434,12 @@ Partial Public Class frmMain
 
 
     Private Sub CM1_OnComm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CM1.OnComm
-        CoMin = CM1.Input
+        ComIn = CM1.Input
         ' From here on a failing statement is skipped and the next one runs, so an offset reply
         ' with fewer than 18 values leaves the remaining CenterValue entries unchanged instead of
         ' raising an error.
         On Error Resume Next
-        Got = CoMin
+        Got = ComIn
         ' In VB, comparing a string with Nothing is also true for an empty string, so an empty
         ' read exits here too.
         If Got = Nothing Then
@@ -530,7 +530,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RadioManualCOmPort_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioManualCOmPort.CheckedChanged
+    Private Sub RadioManualComPort_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioManualComPort.CheckedChanged
         btnRefreshPorts_Click(Nothing, Nothing)
     End Sub
 
@@ -559,7 +559,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbComPorts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbComPorts.Click
-        RadioManualCOmPort.Checked = True
+        RadioManualComPort.Checked = True
     End Sub
 
     Private Sub tmrServoMovementEnd_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrServoMovementEnd.Tick

@@ -195,7 +195,7 @@ Partial Public Class frmMain
 
         RunCount = 0
         Running = True
-        ' DelaY pumps messages while the sequence runs, so Run is disabled to keep a second click
+        ' Delay pumps messages while the sequence runs, so Run is disabled to keep a second click
         ' from starting a nested run of this same handler.
         btnRun.Enabled = False
         btnStop.Enabled = True
@@ -222,18 +222,18 @@ Partial Public Class frmMain
                     If Len(TempStr) >= 4 Then
                         If TempStr.Contains("DELAY") Then
                             Temp = TempStr.Split(" ")
-                            DelaY(Temp(1)) '' Read line number Delay time 
+                            Delay(Temp(1)) '' Read line number Delay time 
                         ElseIf TempStr.Contains("HOME") Then
                             RunCount = 0
                         ElseIf TempStr.Contains("PAUSE") Then
                             ' Loop till user clicks continue ribbon or stop. Changing row is indication that user wants to move further.
                             Dim RowBefore As Integer
                             RowBefore = CodeFlow.CurrentCellAddress.Y
-                            ' DelaY keeps pumping messages here, so selecting another row or
+                            ' Delay keeps pumping messages here, so selecting another row or
                             ' pressing Stop ends the pause.
                             While CodeFlow.CurrentCellAddress.Y = RowBefore
                                 If Running = False Then Exit While
-                                DelaY(100)
+                                Delay(100)
                                 ' wait till user clicks next ribbon.
                             End While
 
@@ -317,16 +317,16 @@ Partial Public Class frmMain
                             sld18.Value = CInt(Temps(18))
 
                             ' The move waits only when the port is open. After about 225 ms (three
-                            ' 75 ms waits from DelaY(300)) the flag is cleared and
+                            ' 75 ms waits from Delay(300)) the flag is cleared and
                             ' tmrServoMovementEnd is started. The run continues only once
                             ' ServoMovementEndFlag is True again.
                             If (CM1.PortOpen = True) Then
                                 ServoMovementEndFlag = True
-                                DelaY(300)
+                                Delay(300)
                                 ServoMovementEndFlag = False
                                 tmrServoMovementEnd.Enabled = True
                                 While (ServoMovementEndFlag = False)
-                                    DelaY(5)
+                                    Delay(5)
                                 End While
                             End If
                             chkInit.CheckState = CheckState.Checked
@@ -341,7 +341,7 @@ Partial Public Class frmMain
                     End If
 
                     If chkDefDly.Checked = True Then
-                        DelaY(Val(cmbDefDelay.SelectedItem.ToString))
+                        Delay(Val(cmbDefDelay.SelectedItem.ToString))
                     End If
                     '' If Loop is checked and also the final row is executed, then set the run-count again to zero
                     If chkLoop.Checked = True And RunCount = (CodeFlow.RowCount - 1) Then
@@ -379,7 +379,7 @@ Partial Public Class frmMain
         If Len(TempStr) >= 4 Then
             If TempStr.Contains("DELAY") Then
                 Temp = TempStr.Split(" ")
-                DelaY(Temp(1)) '' Read line number Delay time 
+                Delay(Temp(1)) '' Read line number Delay time 
             ElseIf TempStr.Contains("HOME") Then
                 CodeFlow.CurrentCell = CodeFlow.Item(0, 0)
             ElseIf TempStr.Contains("GOTO") Then
@@ -502,7 +502,7 @@ Partial Public Class frmMain
             sld17.Value = NextValue(17)
             sld18.Value = NextValue(18)
 
-            DelaY(3)
+            Delay(3)
             ' A stop leaves the sliders at their intermediate positions, because the final ReqVal
             ' assignment below is skipped.
             If Running = False Then Exit Sub
@@ -544,7 +544,7 @@ Partial Public Class frmMain
     ''' that it runs CInt(DelayTime / 100) waits of 75 ms each, so DELAY 1000 takes about 10 × 75 =
     ''' 750 ms, and DELAY 250 rounds to 2 waits, about 150 ms. DelayTime must not be negative.
     ''' </summary>
-    Private Sub DelaY(ByVal DelayTime As Integer)
+    Private Sub Delay(ByVal DelayTime As Integer)
 
         ' Timer.Interval must be at least 1, so a zero request becomes 1 ms.
         If DelayTime = 0 Then DelayTime = 1
@@ -564,13 +564,13 @@ Partial Public Class frmMain
         Else
             Dim counter As Integer
             For counter = 1 To CInt(DelayTime / 100)
-                DelAy2()
+                DelayStep()
             Next
 
         End If
     End Sub
 
-    Private Sub DelAy2()
+    Private Sub DelayStep()
         ' Disabling first restarts the countdown from the full 75 ms.
         tmrDelay.Enabled = False
         DelayRunning = True

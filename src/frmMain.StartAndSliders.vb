@@ -86,14 +86,14 @@ Partial Public Class frmMain
 
         End If
 
-        Dim SelConTYPE As String
-        SelConTYPE = GetLastConType()
-        If SelConTYPE = "USB" Then
+        Dim SelConType As String
+        SelConType = GetLastConType()
+        If SelConType = "USB" Then
             RadioUSB.Checked = True
-        ElseIf SelConTYPE = "Bluetooth" Then
+        ElseIf SelConType = "Bluetooth" Then
             radioBluetooth.Checked = True
-        ElseIf SelConTYPE = "Manual" Then
-            RadioManualCOmPort.Checked = True
+        ElseIf SelConType = "Manual" Then
+            RadioManualComPort.Checked = True
         Else
             RadioUSB.Checked = True
         End If

@@ -130,7 +130,7 @@ Partial Class frmMain
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.btnRefreshPorts = New System.Windows.Forms.PictureBox
         Me.cmbComPorts = New System.Windows.Forms.ComboBox
-        Me.RadioManualCOmPort = New System.Windows.Forms.RadioButton
+        Me.RadioManualComPort = New System.Windows.Forms.RadioButton
         Me.radioBluetooth = New System.Windows.Forms.RadioButton
         Me.RadioUSB = New System.Windows.Forms.RadioButton
         Me.Pic2Green = New System.Windows.Forms.PictureBox
@@ -176,7 +176,7 @@ Partial Class frmMain
         Me.chkIdle3 = New System.Windows.Forms.CheckBox
         Me.chkIdle2 = New System.Windows.Forms.CheckBox
         Me.chkIdle1 = New System.Windows.Forms.CheckBox
-        Me.cmdOpenFIle = New System.Windows.Forms.Button
+        Me.cmdOpenFile = New System.Windows.Forms.Button
         Me.cmdSaveFile = New System.Windows.Forms.Button
         Me.Label3 = New System.Windows.Forms.Label
         Me.btnSaveConfig = New System.Windows.Forms.Button
@@ -1423,7 +1423,7 @@ Partial Class frmMain
         Me.GroupBox4.BackColor = System.Drawing.Color.White
         Me.GroupBox4.Controls.Add(Me.btnRefreshPorts)
         Me.GroupBox4.Controls.Add(Me.cmbComPorts)
-        Me.GroupBox4.Controls.Add(Me.RadioManualCOmPort)
+        Me.GroupBox4.Controls.Add(Me.RadioManualComPort)
         Me.GroupBox4.Controls.Add(Me.radioBluetooth)
         Me.GroupBox4.Controls.Add(Me.RadioUSB)
         Me.GroupBox4.Controls.Add(Me.Pic2Green)
@@ -1462,16 +1462,16 @@ Partial Class frmMain
         Me.cmbComPorts.Size = New System.Drawing.Size(96, 24)
         Me.cmbComPorts.TabIndex = 154
         '
-        'RadioManualCOmPort
+        'RadioManualComPort
         '
-        Me.RadioManualCOmPort.AutoSize = True
-        Me.RadioManualCOmPort.ForeColor = System.Drawing.Color.Indigo
-        Me.RadioManualCOmPort.Location = New System.Drawing.Point(7, 42)
-        Me.RadioManualCOmPort.Name = "RadioManualCOmPort"
-        Me.RadioManualCOmPort.Size = New System.Drawing.Size(159, 20)
-        Me.RadioManualCOmPort.TabIndex = 153
-        Me.RadioManualCOmPort.Text = "Select Port Manually"
-        Me.RadioManualCOmPort.UseVisualStyleBackColor = True
+        Me.RadioManualComPort.AutoSize = True
+        Me.RadioManualComPort.ForeColor = System.Drawing.Color.Indigo
+        Me.RadioManualComPort.Location = New System.Drawing.Point(7, 42)
+        Me.RadioManualComPort.Name = "RadioManualComPort"
+        Me.RadioManualComPort.Size = New System.Drawing.Size(159, 20)
+        Me.RadioManualComPort.TabIndex = 153
+        Me.RadioManualComPort.Text = "Select Port Manually"
+        Me.RadioManualComPort.UseVisualStyleBackColor = True
         '
         'radioBluetooth
         '
@@ -1971,16 +1971,16 @@ Partial Class frmMain
         Me.chkIdle1.Text = "1"
         Me.chkIdle1.UseVisualStyleBackColor = True
         '
-        'cmdOpenFIle
+        'cmdOpenFile
         '
-        Me.cmdOpenFIle.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdOpenFIle.ForeColor = System.Drawing.Color.Purple
-        Me.cmdOpenFIle.Location = New System.Drawing.Point(1056, 27)
-        Me.cmdOpenFIle.Name = "cmdOpenFIle"
-        Me.cmdOpenFIle.Size = New System.Drawing.Size(70, 31)
-        Me.cmdOpenFIle.TabIndex = 219
-        Me.cmdOpenFIle.Text = "Open File"
-        Me.cmdOpenFIle.UseVisualStyleBackColor = True
+        Me.cmdOpenFile.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdOpenFile.ForeColor = System.Drawing.Color.Purple
+        Me.cmdOpenFile.Location = New System.Drawing.Point(1056, 27)
+        Me.cmdOpenFile.Name = "cmdOpenFile"
+        Me.cmdOpenFile.Size = New System.Drawing.Size(70, 31)
+        Me.cmdOpenFile.TabIndex = 219
+        Me.cmdOpenFile.Text = "Open File"
+        Me.cmdOpenFile.UseVisualStyleBackColor = True
         '
         'cmdSaveFile
         '
@@ -2357,7 +2357,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.btnSaveConfig)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.cmdSaveFile)
-        Me.Controls.Add(Me.cmdOpenFIle)
+        Me.Controls.Add(Me.cmdOpenFile)
         Me.Controls.Add(Me.GroupBox5)
         Me.Controls.Add(Me.btnResetLabels)
         Me.Controls.Add(Me.C18)

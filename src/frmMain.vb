@@ -223,10 +223,10 @@ Partial Public Class frmMain
     Friend WithEvents chkIdle2 As System.Windows.Forms.CheckBox
     Friend WithEvents chkIdle1 As System.Windows.Forms.CheckBox
     Friend WithEvents chkControllerDelay As System.Windows.Forms.CheckBox
-    Friend WithEvents cmdOpenFIle As System.Windows.Forms.Button
+    Friend WithEvents cmdOpenFile As System.Windows.Forms.Button
     Friend WithEvents cmdSaveFile As System.Windows.Forms.Button
     Friend WithEvents cmbComPorts As System.Windows.Forms.ComboBox
-    Friend WithEvents RadioManualCOmPort As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioManualComPort As System.Windows.Forms.RadioButton
     Friend WithEvents chkIdle17 As System.Windows.Forms.CheckBox
     Friend WithEvents chkIdle18 As System.Windows.Forms.CheckBox
     Friend WithEvents Label3 As System.Windows.Forms.Label

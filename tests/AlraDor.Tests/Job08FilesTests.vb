@@ -22,7 +22,7 @@ Public Class Job08FilesTests
         Assert.False(FileChanged)
 
         Ui.Fresh()
-        pending = Ui.Begin(Sub(m) Ui.Click(m.cmdOpenFIle))
+        pending = Ui.Begin(Sub(m) Ui.Click(m.cmdOpenFile))
         Ui.ChooseFile(Ui.Get(Function(m) m.OpenDlg), file)
         Ui.Finish(pending)
         Assert.Equal({"BEEP", "DELAY 100", ""}, Ui.Rows())

@@ -111,7 +111,7 @@ Public Class Job12ConnectTests
     <Fact>
     Public Sub AManualPortIsChosenFromTheSystemsPorts()
         Ui.Fresh()
-        Ui.Do(Sub(m) m.RadioManualCOmPort.Checked = True)
+        Ui.Do(Sub(m) m.RadioManualComPort.Checked = True)
         Assert.Equal(SerialPort.GetPortNames(), Ui.Get(Function(m) m.cmbComPorts.Items.Cast(Of String)().ToArray()))
         Using board As New Board(6, "usb")
             ' The list as a machine that names its ports COMn shows it.
