@@ -3,15 +3,12 @@ Imports System.ComponentModel
 Imports System.Management
 Imports AlraDor.Settings
 Imports AlraDor.GlobalVars
-Imports AlraDor.Conversions
 Imports AlraDor.AdditionalForms
 Imports System.Runtime.InteropServices
 
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-#Region ""
 
     ''' <summary>
     ''' Other windows disable this form while open; focus returning here hides frmSettings and gives
@@ -340,7 +337,5 @@ Partial Public Class frmMain
         End If
     End Sub
 
-
-#End Region
 
 End Class
