@@ -21,11 +21,11 @@ Partial Public Class frmMain
             ' Defaults for servos 1 to 18: centre 1500, range 500 to 2500, home 900, direction
             ' True (exported as reverse 0).
             For i = 1 To 18
-                CenterValue(i) = 1500
+                CenterValue(i) = DefaultCenter
                 HomeValue(i) = 900
-                Direction(i) = True
-                MaxValue(i) = 2500
-                MinValue(i) = 500
+                Direction(i) = DefaultDirection
+                MaxValue(i) = DefaultMax
+                MinValue(i) = DefaultMin
                 frmSettings.ComboServo.SelectedIndex = i - 1
             Next
 
@@ -55,11 +55,11 @@ Partial Public Class frmMain
                     ReArrange()
 
                     For i = 1 To 18
-                        CenterValue(i) = 1500
+                        CenterValue(i) = DefaultCenter
                         HomeValue(i) = 900
-                        Direction(i) = True
-                        MaxValue(i) = 2500
-                        MinValue(i) = 500
+                        Direction(i) = DefaultDirection
+                        MaxValue(i) = DefaultMax
+                        MinValue(i) = DefaultMin
                         frmSettings.ComboServo.SelectedIndex = i - 1
                     Next
                     BtnCAll_Click(Nothing, Nothing)
@@ -78,11 +78,11 @@ Partial Public Class frmMain
                     ReArrange()
 
                     For i = 1 To 18
-                        CenterValue(i) = 1500
+                        CenterValue(i) = DefaultCenter
                         HomeValue(i) = 900
-                        Direction(i) = True
-                        MaxValue(i) = 2500
-                        MinValue(i) = 500
+                        Direction(i) = DefaultDirection
+                        MaxValue(i) = DefaultMax
+                        MinValue(i) = DefaultMin
                         frmSettings.ComboServo.SelectedIndex = i - 1
                     Next
                     BtnCAll_Click(Nothing, Nothing)
@@ -104,11 +104,11 @@ Partial Public Class frmMain
                 ReArrange()
 
                 For i = 1 To 18
-                    CenterValue(i) = 1500
+                    CenterValue(i) = DefaultCenter
                     HomeValue(i) = 900
-                    Direction(i) = True
-                    MaxValue(i) = 2500
-                    MinValue(i) = 500
+                    Direction(i) = DefaultDirection
+                    MaxValue(i) = DefaultMax
+                    MinValue(i) = DefaultMin
                     frmSettings.ComboServo.SelectedIndex = i - 1
                 Next
                 BtnCAll_Click(Nothing, Nothing)

@@ -173,11 +173,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        Dim Inchar As Byte
+        Dim result As Byte
 
-        Inchar = MsgBox("Do you want to delete all data in list?", MsgBoxStyle.YesNo, "Clear All Data?")
-        ' 6 is the Yes result of a YesNo message box.
-        If Inchar = 6 Then
+        result = MsgBox("Do you want to delete all data in list?", MsgBoxStyle.YesNo, "Clear All Data?")
+        If result = MsgBoxResult.Yes Then
 
             CodeFlow.Rows.Clear()
             ' Leaves one empty row so the grid is never without rows after clearing.

@@ -99,77 +99,77 @@ Partial Public Class frmMain
     Private Sub C1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1.Click
         ' Setting Value raises ValueChanged, so the value label and any group move update exactly
         ' as if the slider had been dragged. This throws if 1500 is outside the slider's range.
-        sld1.Value = 1500
+        sld1.Value = DefaultCenter
     End Sub
 
     Private Sub C2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C2.Click
-        sld2.Value = 1500
+        sld2.Value = DefaultCenter
     End Sub
 
     Private Sub C3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C3.Click
-        sld3.Value = 1500
+        sld3.Value = DefaultCenter
 
     End Sub
 
     Private Sub C4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C4.Click
-        sld4.Value = 1500
+        sld4.Value = DefaultCenter
 
     End Sub
     Private Sub C5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C5.Click
-        sld5.Value = 1500
+        sld5.Value = DefaultCenter
 
     End Sub
     Private Sub C6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C6.Click
-        sld6.Value = 1500
+        sld6.Value = DefaultCenter
 
     End Sub
     Private Sub C7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C7.Click
-        sld7.Value = 1500
+        sld7.Value = DefaultCenter
 
     End Sub
     Private Sub C8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C8.Click
-        sld8.Value = 1500
+        sld8.Value = DefaultCenter
 
     End Sub
     Private Sub C9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C9.Click
-        sld9.Value = 1500
+        sld9.Value = DefaultCenter
 
     End Sub
     Private Sub C10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C10.Click
-        sld10.Value = 1500
+        sld10.Value = DefaultCenter
 
     End Sub
 
     Private Sub C11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C11.Click
-        sld11.Value = 1500
+        sld11.Value = DefaultCenter
 
     End Sub
     Private Sub C12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C12.Click
-        sld12.Value = 1500
+        sld12.Value = DefaultCenter
 
     End Sub
     Private Sub C13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C13.Click
-        sld13.Value = 1500
+        sld13.Value = DefaultCenter
 
     End Sub
     Private Sub C14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C14.Click
-        sld14.Value = 1500
+        sld14.Value = DefaultCenter
 
     End Sub
     Private Sub C15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C15.Click
-        sld15.Value = 1500
+        sld15.Value = DefaultCenter
 
     End Sub
     Private Sub C16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C16.Click
-        sld16.Value = 1500
+        sld16.Value = DefaultCenter
 
     End Sub
     Private Sub C17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C17.Click
-        sld17.Value = 1500
+        sld17.Value = DefaultCenter
 
     End Sub
     Private Sub C18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C18.Click
-        sld18.Value = 1500
+        sld18.Value = DefaultCenter
 
     End Sub
     Private Sub lblS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS1.Click

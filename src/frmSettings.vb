@@ -53,7 +53,7 @@ Public Class frmSettings
 
         ' A center other than 1500 counts as an offset. Only the reset button is offered until the
         ' offset is cleared.
-        If ((GlobalVars.CenterValue(ServoIndex + 1)) <> 1500) Then
+        If ((GlobalVars.CenterValue(ServoIndex + 1)) <> DefaultCenter) Then
             btnRstOffset.Enabled = True
             btnCent.Enabled = False
         Else
@@ -603,7 +603,7 @@ Public Class frmSettings
         ' btnCent is usable only while the center is 1500, and btnRstOffset only while it is not.
         ' A center must therefore be reset to 1500 before a new one can be set. A center stored as
         ' exactly 1500 leaves btnCent enabled.
-        If ((GlobalVars.CenterValue(ServoIndex + 1)) <> 1500) Then
+        If ((GlobalVars.CenterValue(ServoIndex + 1)) <> DefaultCenter) Then
             btnRstOffset.Enabled = True
             btnCent.Enabled = False
         Else
@@ -613,7 +613,7 @@ Public Class frmSettings
         GlobalVars.SendState = 33
         ' Returning sls to 1500 raises sls_ValueChanged, which moves the main slider to 1500 when
         ' that lies inside its range. If sls is already at 1500, no event is raised.
-        sls.Value = 1500
+        sls.Value = DefaultCenter
         GlobalVars.FileChanged = True
     End Sub
 
@@ -707,8 +707,7 @@ Public Class frmSettings
         'Reset all settings and clear eeprom
         Dim msgResult As Integer
         msgResult = MsgBox("This will reset all setting and stored setting in EEPROM. Do you wish to Reset all settings?", MsgBoxStyle.YesNo, "Reset Settings?")
-        ' 6 is the value of MsgBoxResult.Yes.
-        If msgResult = 6 Then
+        If msgResult = MsgBoxResult.Yes Then
 
             'reset all values
             Dim ServoIndex As Integer = 1
@@ -719,12 +718,12 @@ Public Class frmSettings
             ' already selected raises no event. In that case the selection of index 0 after the
             ' loop still refreshes servo 1.
             Do While ServoIndex <= 18
-                GlobalVars.CenterValue(ServoIndex) = 1500
-                GlobalVars.HomeValue(ServoIndex) = 1500
-                GlobalVars.MinValue(ServoIndex) = 500
-                GlobalVars.MaxValue(ServoIndex) = 2500
-                GlobalVars.Group(ServoIndex) = 0 ' zero group for reset 
-                GlobalVars.Direction(ServoIndex) = True
+                GlobalVars.CenterValue(ServoIndex) = DefaultCenter
+                GlobalVars.HomeValue(ServoIndex) = DefaultCenter
+                GlobalVars.MinValue(ServoIndex) = DefaultMin
+                GlobalVars.MaxValue(ServoIndex) = DefaultMax
+                GlobalVars.Group(ServoIndex) = DefaultGroup
+                GlobalVars.Direction(ServoIndex) = DefaultDirection
                 'cause the event to fire
                 ComboServo.SelectedIndex = ServoIndex - 1
                 ServoIndex = ServoIndex + 1
@@ -953,14 +952,14 @@ Public Class frmSettings
     ''' </summary>
     Private Sub btnRstOffset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRstOffset.Click
         'Reset Center value for the selected servo and uppdate to center
-        GlobalVars.CenterValue(ServoIndex + 1) = 1500
+        GlobalVars.CenterValue(ServoIndex + 1) = DefaultCenter
         btnRstOffset.Enabled = False
         btnCent.Enabled = True
         lblCent.Text = "Center Position : " & CStr(GlobalVars.CenterValue(ServoIndex + 1))
 
         ' This raises sls_ValueChanged, which moves the main slider to 1500 if that is inside its
         ' range.
-        sls.Value = 1500
+        sls.Value = DefaultCenter
         GlobalVars.SendState = 33
         GlobalVars.FileChanged = True
     End Sub
@@ -971,7 +970,7 @@ Public Class frmSettings
     ''' </summary>
     Private Sub C1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1.Click
         'center value for processing
-        sls.Value = 1500
+        sls.Value = DefaultCenter
     End Sub
 
     Private Sub cmbGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGroup.SelectedIndexChanged
@@ -991,8 +990,7 @@ Public Class frmSettings
     Private Sub btnClrGroups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClrGroups.Click
         Dim msgResult As Integer
         msgResult = MsgBox("This will reset all current defined Groups. Do you wish to clear all Groups?", MsgBoxStyle.YesNo, "Clear Groups?")
-        ' 6 is the value of MsgBoxResult.Yes.
-        If msgResult = 6 Then
+        If msgResult = MsgBoxResult.Yes Then
             ' This local shadows the ServoIndex field, so the selected servo is not changed by
             ' this loop.
             Dim ServoIndex As Integer
