@@ -138,7 +138,7 @@ NextVal:
             SendState = 14
         ElseIf SendState = 14 Then
             SendReverse()
-            SendState = 15
+            SendState = GetEnded
         ElseIf SendState = 20 Then
             If frmMain.CM1.PortOpen Then
                 frmMain.CM1.Output = Chr(170) & Chr(21)
@@ -147,19 +147,19 @@ NextVal:
             End If
             ' The state moves on even when the port is closed, so the request is not repeated
             ' later.
-            SendState = 15
+            SendState = GetEnded
         ElseIf SendState = 31 Then
             SendMin()
-            SendState = 15
+            SendState = GetEnded
         ElseIf SendState = 32 Then
             SendMax()
-            SendState = 15
+            SendState = GetEnded
         ElseIf SendState = 33 Then
             SendOffset()
-            SendState = 15
+            SendState = GetEnded
         ElseIf SendState = 34 Then
             SendReverse()
-            SendState = 15
+            SendState = GetEnded
         Else
             ' The speed frame is one-shot. The flag is cleared here, so the next call sends
             ' positions again.
