@@ -3,104 +3,102 @@ Option Explicit On
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Private Sub btnAddMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddMove.Click
-        Dim Donotuse(18) As String
-        Dim TempStr As String
+        Dim ServoToken(18) As String
         If chkIdle1.Checked = True Then
-            Donotuse(1) = "X "
+            ServoToken(1) = "X "
         Else
-            Donotuse(1) = CStr(sld1.Value) & " "
+            ServoToken(1) = sld1.Value & " "
         End If
         If chkIdle2.Checked = True Then
-            Donotuse(2) = "X "
+            ServoToken(2) = "X "
         Else
-            Donotuse(2) = CStr(sld2.Value) & " "
+            ServoToken(2) = sld2.Value & " "
         End If
         If chkIdle3.Checked = True Then
-            Donotuse(3) = "X "
+            ServoToken(3) = "X "
         Else
-            Donotuse(3) = CStr(sld3.Value) & " "
+            ServoToken(3) = sld3.Value & " "
         End If
         If chkIdle4.Checked = True Then
-            Donotuse(4) = "X "
+            ServoToken(4) = "X "
         Else
-            Donotuse(4) = CStr(sld4.Value) & " "
+            ServoToken(4) = sld4.Value & " "
         End If
         If chkIdle5.Checked = True Then
-            Donotuse(5) = "X "
+            ServoToken(5) = "X "
         Else
-            Donotuse(5) = CStr(sld5.Value) & " "
+            ServoToken(5) = sld5.Value & " "
         End If
         If chkIdle6.Checked = True Then
-            Donotuse(6) = "X "
+            ServoToken(6) = "X "
         Else
-            Donotuse(6) = CStr(sld6.Value) & " "
+            ServoToken(6) = sld6.Value & " "
         End If
         If chkIdle7.Checked = True Then
-            Donotuse(7) = "X "
+            ServoToken(7) = "X "
         Else
-            Donotuse(7) = CStr(sld7.Value) & " "
+            ServoToken(7) = sld7.Value & " "
         End If
         If chkIdle8.Checked = True Then
-            Donotuse(8) = "X "
+            ServoToken(8) = "X "
         Else
-            Donotuse(8) = CStr(sld8.Value) & " "
+            ServoToken(8) = sld8.Value & " "
         End If
         If chkIdle9.Checked = True Then
-            Donotuse(9) = "X "
+            ServoToken(9) = "X "
         Else
-            Donotuse(9) = CStr(sld9.Value) & " "
+            ServoToken(9) = sld9.Value & " "
         End If
         If chkIdle10.Checked = True Then
-            Donotuse(10) = "X "
+            ServoToken(10) = "X "
         Else
-            Donotuse(10) = CStr(sld10.Value) & " "
+            ServoToken(10) = sld10.Value & " "
         End If
         If chkIdle11.Checked = True Then
-            Donotuse(11) = "X "
+            ServoToken(11) = "X "
         Else
-            Donotuse(11) = CStr(sld11.Value) & " "
+            ServoToken(11) = sld11.Value & " "
         End If
         If chkIdle12.Checked = True Then
-            Donotuse(12) = "X "
+            ServoToken(12) = "X "
         Else
-            Donotuse(12) = CStr(sld12.Value) & " "
+            ServoToken(12) = sld12.Value & " "
         End If
         If chkIdle13.Checked = True Then
-            Donotuse(13) = "X "
+            ServoToken(13) = "X "
         Else
-            Donotuse(13) = CStr(sld13.Value) & " "
+            ServoToken(13) = sld13.Value & " "
         End If
         If chkIdle14.Checked = True Then
-            Donotuse(14) = "X "
+            ServoToken(14) = "X "
         Else
-            Donotuse(14) = CStr(sld14.Value) & " "
+            ServoToken(14) = sld14.Value & " "
         End If
         If chkIdle15.Checked = True Then
-            Donotuse(15) = "X "
+            ServoToken(15) = "X "
         Else
-            Donotuse(15) = CStr(sld15.Value) & " "
+            ServoToken(15) = sld15.Value & " "
         End If
         If chkIdle16.Checked = True Then
-            Donotuse(16) = "X "
+            ServoToken(16) = "X "
         Else
-            Donotuse(16) = CStr(sld16.Value) & " "
+            ServoToken(16) = sld16.Value & " "
         End If
         If chkIdle17.Checked = True Then
-            Donotuse(17) = "X "
+            ServoToken(17) = "X "
         Else
-            Donotuse(17) = CStr(sld17.Value) & " "
+            ServoToken(17) = sld17.Value & " "
         End If
         If chkIdle18.Checked = True Then
-            Donotuse(18) = "X "
+            ServoToken(18) = "X "
         Else
-            Donotuse(18) = CStr(sld18.Value) & " "
+            ServoToken(18) = sld18.Value & " "
         End If
 
         ' Tokens are in channel order 1 to 18 and each ends with a space. Split(" ") in the run
         ' and step code therefore puts channel n at index n and leaves an empty last element. "X"
         ' marks an idle channel.
-        TempStr = "SERVO: " & Donotuse(1) & Donotuse(2) & Donotuse(3) & Donotuse(4) & Donotuse(5) & Donotuse(6) & Donotuse(7) & Donotuse(8) & Donotuse(9) & Donotuse(10) & Donotuse(11) & Donotuse(12) & Donotuse(13) & Donotuse(14) & Donotuse(15) & Donotuse(16) & Donotuse(17) & Donotuse(18)
-        Content = TempStr
+        Content = "SERVO: " & ServoToken(1) & ServoToken(2) & ServoToken(3) & ServoToken(4) & ServoToken(5) & ServoToken(6) & ServoToken(7) & ServoToken(8) & ServoToken(9) & ServoToken(10) & ServoToken(11) & ServoToken(12) & ServoToken(13) & ServoToken(14) & ServoToken(15) & ServoToken(16) & ServoToken(17) & ServoToken(18)
         AddContent()
     End Sub
 
@@ -120,7 +118,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFunction.Click
-        Dim TempStr As String
         Dim FuncExist As Boolean
         FuncExist = False
         Content = "FUNCTION " & cmbFunction.SelectedItem
@@ -141,8 +138,7 @@ Partial Public Class frmMain
         If FuncExist = False Then
             ' Comment text containing the word "Comment" is not appended.
             If Not txtComment.Text.Contains("Comment") Then
-                TempStr = " : " & txtComment.Text
-                Content = Content & TempStr
+                Content = Content & " : " & txtComment.Text
             End If
             AddContent()
         Else
@@ -180,7 +176,7 @@ Partial Public Class frmMain
 
             CodeFlow.Rows.Clear()
             ' Leaves one empty row so the grid is never without rows after clearing.
-            Dim Demot As Integer = CodeFlow.Rows.Add()
+            CodeFlow.Rows.Add()
             ReArrange()
             FileChanged = True
         End If
@@ -237,8 +233,7 @@ Partial Public Class frmMain
                             End While
 
                         ElseIf TempStr.Contains("FUNCTION") Then
-                            Dim Func() As String
-                            Func = TempStr.Split(" ")
+                            ' A FUNCTION row only marks the place that a function jumps to.
                         ElseIf TempStr.Contains("GOTO") Then
                             Dim Gotos() As String
                             Gotos = TempStr.Split(" ")
@@ -370,7 +365,6 @@ Partial Public Class frmMain
         Dim GotoLine As Integer
         chkInit.CheckState = CheckState.Unchecked
         If Runspeed = 0 Then Runspeed = 1
-        TempStr = ""
         TempStr = CodeFlow.Item(1, CodeFlow.CurrentCellAddress.Y).Value
         CodeFlow.Refresh()
 
@@ -384,7 +378,6 @@ Partial Public Class frmMain
             ElseIf TempStr.Contains("GOTO") Then
                 Dim Gotos() As String
                 Gotos = TempStr.Split(" ")
-                GotoLine = 0
                 GotoLine = CInt(Gotos(1))
                 ' GotoLine is a zero-based row index, matching the GOTO handling in btnRun.
                 CodeFlow.CurrentCell = CodeFlow.Item(0, GotoLine)
