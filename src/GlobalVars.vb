@@ -117,7 +117,6 @@ NextVal:
         SliderValue(16) = frmMain.sld16.Value
         SliderValue(17) = frmMain.sld17.Value
         SliderValue(18) = frmMain.sld18.Value
-        Dim SendString2 As String
         ' Each position is split into two 7-bit parts so that no data byte reaches 128. For
         ' example, 1500 becomes LSB 92 and MSB 11, since 11 × 128 + 92 = 1500. A value above 16383
         ' would push the MSB past 127.
@@ -125,7 +124,6 @@ NextVal:
             ServoMSB(J) = Int(SliderValue(J) / 128)
             ServoLSB(J) = SliderValue(J) Mod 128
         Next
-        SendString2 = ""
         ' A call that handles a configuration or request state sends no position frame.
         If SendState = 11 Then
             SendMin()
@@ -165,15 +163,10 @@ NextVal:
             ' positions again.
             If SlowSpeedOutputEnable = False Then
                 SendString = Chr(170) & Chr(10) & Chr(ServoLSB(1)) & Chr(ServoMSB(1)) & Chr(ServoLSB(2)) & Chr(ServoMSB(2)) & Chr(ServoLSB(3)) & Chr(ServoMSB(3)) & Chr(ServoLSB(4)) & Chr(ServoMSB(4)) & Chr(ServoLSB(5)) & Chr(ServoMSB(5)) & Chr(ServoLSB(6)) & Chr(ServoMSB(6)) & Chr(ServoLSB(7)) & Chr(ServoMSB(7)) & Chr(ServoLSB(8)) & Chr(ServoMSB(8)) & Chr(ServoLSB(9)) & Chr(ServoMSB(9)) & Chr(ServoLSB(10)) & Chr(ServoMSB(10)) & Chr(ServoLSB(11)) & Chr(ServoMSB(11)) & Chr(ServoLSB(12)) & Chr(ServoMSB(12)) & Chr(ServoLSB(13)) & Chr(ServoMSB(13)) & Chr(ServoLSB(14)) & Chr(ServoMSB(14)) & Chr(ServoLSB(15)) & Chr(ServoMSB(15)) & Chr(ServoLSB(16)) & Chr(ServoMSB(16)) & Chr(ServoLSB(17)) & Chr(ServoMSB(17)) & Chr(ServoLSB(18)) & Chr(ServoMSB(18))
-                SendString2 = 170 & " " & 10 & " " & ServoLSB(1) & " " & ServoMSB(1) & " " & ServoLSB(2) & " " & ServoMSB(2) & " " & ServoLSB(3) & " " & ServoMSB(3) & " " & ServoLSB(4) & " " & ServoMSB(4) & " " & ServoLSB(5) & " " & ServoMSB(5) & " " & ServoLSB(6) & " " & ServoMSB(6) & " " & ServoLSB(7) & " " & ServoMSB(7) & " " & ServoLSB(8) & " " & ServoMSB(8) & " " & ServoLSB(9) & " " & ServoMSB(9) & " " & ServoLSB(10) & " " & ServoMSB(10) & " " & ServoLSB(11) & " " & ServoMSB(11) & " " & ServoLSB(12) & " " & ServoMSB(12) & " " & ServoLSB(13) & " " & ServoMSB(13) & " " & ServoLSB(14) & " " & ServoMSB(14) & " " & ServoLSB(15) & " " & ServoMSB(15) & " " & ServoLSB(16) & " " & ServoMSB(16) & " " & ServoLSB(17) & " " & ServoMSB(17) & " " & ServoLSB(18) & " " & ServoMSB(18)
                 SendState = 0
             Else
                 SlowSpeedOutputEnable = False
-                Dim SpeedToSend As Integer = 1
-                SpeedToSend = Runspeed
-                SendString = Chr(170) & Chr(8) & Chr(SpeedToSend)
-
-                SendString2 = 170 & " " & 8 & " " & SpeedToSend
+                SendString = Chr(170) & Chr(8) & Chr(Runspeed)
                 SendState = 1
             End If
             If frmMain.CM1.PortOpen Then
@@ -252,9 +245,8 @@ NextVal:
         For J = 1 To 18
             ' The offset frame carries CenterValue, split into 7-bit parts the same way as
             ' positions.
-            Dim offset_t As Integer = CenterValue(J)
-            SendString = SendString & Chr(offset_t Mod 128)
-            SendString = SendString & Chr(Int(offset_t / 128))
+            SendString = SendString & Chr(CenterValue(J) Mod 128)
+            SendString = SendString & Chr(Int(CenterValue(J) / 128))
         Next
         If frmMain.CM1.PortOpen Then
             frmMain.CM1.Output = SendString

@@ -446,9 +446,7 @@ Partial Public Class frmMain
         If CurrentOpenedorSavedFile = "" Then
             SaveAsToolStripMenuItem_Click(Nothing, Nothing)
         Else
-            Dim Content
-            Content = PrepareSaveContents()
-            If SaveTextToFile(Content, CurrentOpenedorSavedFile) Then
+            If SaveTextToFile(PrepareSaveContents(), CurrentOpenedorSavedFile) Then
                 ToolStripStatusLabel1.Text = "File Saved Successfully"
                 Me.Text = FormTitle & " : " & CurrentOpenedorSavedFile
                 FileChanged = 0
@@ -461,9 +459,7 @@ Partial Public Class frmMain
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         SaveDlg.Filter = "Servo Controller Files (*.sc3)|*.sc3"
         If SaveDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            Dim Content
-            Content = PrepareSaveContents()
-            If SaveTextToFile(Content, SaveDlg.FileName) Then
+            If SaveTextToFile(PrepareSaveContents(), SaveDlg.FileName) Then
                 ToolStripStatusLabel1.Text = "File Saved Successfully"
 
                 CurrentOpenedorSavedFile = SaveDlg.FileName

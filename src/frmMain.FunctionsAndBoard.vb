@@ -164,12 +164,12 @@ Partial Public Class frmMain
         GetFnLocation(8)
     End Sub
 
-    Sub GetFnLocation(ByVal FunctionName As Integer)
+    Sub GetFnLocation(ByVal FunctionNumber As Integer)
 
         ' 65000 is the not-found marker, so the search assumes fewer than 65000 rows.
         Dim SearchPos As Integer = 65000
         Dim textstr As String
-        Content = "FUNCTION " & FunctionName
+        Content = "FUNCTION " & FunctionNumber
 
         For rows As Integer = 0 To CodeFlow.RowCount - 1
             'loop through all rows
@@ -186,7 +186,7 @@ Partial Public Class frmMain
         Next
 
         If SearchPos = 65000 Then
-            ToolStripStatusLabel1.Text = ("Function " & FunctionName & " not found")
+            ToolStripStatusLabel1.Text = ("Function " & FunctionNumber & " not found")
         Else
             ' RunCount is left at the found row.
             RunCount = SearchPos

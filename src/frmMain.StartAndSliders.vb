@@ -150,8 +150,7 @@ Partial Public Class frmMain
     ''' </summary>
     Function SetLastConType(ByVal ConType As String)
         On Error Resume Next
-        Dim result As String
-        result = SaveTextToFile(ConType, ConTypeFileName, "")
+        SaveTextToFile(ConType, ConTypeFileName, "")
         SetLastConType = True
 
     End Function
