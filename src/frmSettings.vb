@@ -36,10 +36,10 @@ Public Class frmSettings
         ' & binds looser than +, so the sum is taken first. Index 0 gives "Settings for Servo 1".
         Label2.Text = "Settings for Servo " & ServoIndex + 1
 
-        lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(ServoIndex + 1))
-        lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(ServoIndex + 1))
-        lblCent.Text = "Center Position : " & CStr(GlobalVars.CenterValue(ServoIndex + 1))
-        lblHome.Text = "Home Position : " & CStr(GlobalVars.HomeValue(ServoIndex + 1))
+        lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(ServoIndex + 1)
+        lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(ServoIndex + 1)
+        lblCent.Text = "Center Position : " & GlobalVars.CenterValue(ServoIndex + 1)
+        lblHome.Text = "Home Position : " & GlobalVars.HomeValue(ServoIndex + 1)
 
         ' Direction True is the normal sense and is shown unchecked.
         If (GlobalVars.Direction(ServoIndex + 1)) Then
@@ -157,92 +157,92 @@ Public Class frmSettings
                 ' Maximum.
                 frmMain.sld1.Maximum = sls.Value
                 frmMain.sld1.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(1))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(1)
             Case 1
                 GlobalVars.MaxValue(2) = sls.Value
                 frmMain.sld2.Maximum = sls.Value
                 frmMain.sld2.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(2))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(2)
             Case 2
                 GlobalVars.MaxValue(3) = sls.Value
                 frmMain.sld3.Maximum = sls.Value
                 frmMain.sld3.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(3))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(3)
             Case 3
                 GlobalVars.MaxValue(4) = sls.Value
                 frmMain.sld4.Maximum = sls.Value
                 frmMain.sld4.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(4))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(4)
             Case 4
                 GlobalVars.MaxValue(5) = sls.Value
                 frmMain.sld5.Maximum = sls.Value
                 frmMain.sld5.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(5))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(5)
             Case 5
                 GlobalVars.MaxValue(6) = sls.Value
                 frmMain.sld6.Maximum = sls.Value
                 frmMain.sld6.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(6))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(6)
             Case 6
                 GlobalVars.MaxValue(7) = sls.Value
                 frmMain.sld7.Maximum = sls.Value
                 frmMain.sld7.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(7))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(7)
             Case 7
                 GlobalVars.MaxValue(8) = sls.Value
                 frmMain.sld8.Maximum = sls.Value
                 frmMain.sld8.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(8))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(8)
             Case 8
                 GlobalVars.MaxValue(9) = sls.Value
                 frmMain.sld9.Maximum = sls.Value
                 frmMain.sld9.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(9))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(9)
             Case 9
                 GlobalVars.MaxValue(10) = sls.Value
                 frmMain.sld10.Maximum = sls.Value
                 frmMain.sld10.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(10))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(10)
             Case 10
                 GlobalVars.MaxValue(11) = sls.Value
                 frmMain.sld11.Maximum = sls.Value
                 frmMain.sld11.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(11))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(11)
             Case 11
                 GlobalVars.MaxValue(12) = sls.Value
                 frmMain.sld12.Maximum = sls.Value
                 frmMain.sld12.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(12))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(12)
             Case 12
                 GlobalVars.MaxValue(13) = sls.Value
                 frmMain.sld13.Maximum = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(13))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(13)
                 frmMain.sld13.Value = sls.Value
             Case 13
                 GlobalVars.MaxValue(14) = sls.Value
                 frmMain.sld14.Maximum = sls.Value
                 frmMain.sld14.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(14))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(14)
             Case 14
                 GlobalVars.MaxValue(15) = sls.Value
                 frmMain.sld15.Maximum = sls.Value
                 frmMain.sld15.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(15))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(15)
             Case 15
                 GlobalVars.MaxValue(16) = sls.Value
                 frmMain.sld16.Maximum = sls.Value
                 frmMain.sld16.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(16))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(16)
             Case 16
                 GlobalVars.MaxValue(17) = sls.Value
                 frmMain.sld17.Maximum = sls.Value
                 frmMain.sld17.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(17))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(17)
             Case 17
                 GlobalVars.MaxValue(18) = sls.Value
                 frmMain.sld18.Maximum = sls.Value
                 frmMain.sld18.Value = sls.Value
-                lblMax.Text = "Maximum Movement : " & CStr(GlobalVars.MaxValue(18))
+                lblMax.Text = "Maximum Movement : " & GlobalVars.MaxValue(18)
         End Select
         ' Code 32 marks a maximum change for sending. Minimum uses 31, center 33, direction 34 and
         ' a full reset 11.
@@ -263,92 +263,92 @@ Public Class frmSettings
                 ' Minimum.
                 frmMain.sld1.Minimum = sls.Value
                 frmMain.sld1.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(1))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(1)
             Case 1
                 GlobalVars.MinValue(2) = sls.Value
                 frmMain.sld2.Minimum = sls.Value
                 frmMain.sld2.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(2))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(2)
             Case 2
                 GlobalVars.MinValue(3) = sls.Value
                 frmMain.sld3.Minimum = sls.Value
                 frmMain.sld3.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(3))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(3)
             Case 3
                 GlobalVars.MinValue(4) = sls.Value
                 frmMain.sld4.Minimum = sls.Value
                 frmMain.sld4.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(4))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(4)
             Case 4
                 GlobalVars.MinValue(5) = sls.Value
                 frmMain.sld5.Minimum = sls.Value
                 frmMain.sld5.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(5))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(5)
             Case 5
                 GlobalVars.MinValue(6) = sls.Value
                 frmMain.sld6.Minimum = sls.Value
                 frmMain.sld6.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(6))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(6)
             Case 6
                 GlobalVars.MinValue(7) = sls.Value
                 frmMain.sld7.Minimum = sls.Value
                 frmMain.sld7.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(7))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(7)
             Case 7
                 GlobalVars.MinValue(8) = sls.Value
                 frmMain.sld8.Minimum = sls.Value
                 frmMain.sld8.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(8))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(8)
             Case 8
                 GlobalVars.MinValue(9) = sls.Value
                 frmMain.sld9.Minimum = sls.Value
                 frmMain.sld9.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(9))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(9)
             Case 9
                 GlobalVars.MinValue(10) = sls.Value
                 frmMain.sld10.Minimum = sls.Value
                 frmMain.sld10.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(10))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(10)
             Case 10
                 GlobalVars.MinValue(11) = sls.Value
                 frmMain.sld11.Minimum = sls.Value
                 frmMain.sld11.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(11))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(11)
             Case 11
                 GlobalVars.MinValue(12) = sls.Value
                 frmMain.sld12.Minimum = sls.Value
                 frmMain.sld12.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(12))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(12)
             Case 12
                 GlobalVars.MinValue(13) = sls.Value
                 frmMain.sld13.Minimum = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(13))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(13)
                 frmMain.sld13.Value = sls.Value
             Case 13
                 GlobalVars.MinValue(14) = sls.Value
                 frmMain.sld14.Minimum = sls.Value
                 frmMain.sld14.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(14))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(14)
             Case 14
                 GlobalVars.MinValue(15) = sls.Value
                 frmMain.sld15.Minimum = sls.Value
                 frmMain.sld15.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(15))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(15)
             Case 15
                 GlobalVars.MinValue(16) = sls.Value
                 frmMain.sld16.Minimum = sls.Value
                 frmMain.sld16.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(16))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(16)
             Case 16
                 GlobalVars.MinValue(17) = sls.Value
                 frmMain.sld17.Minimum = sls.Value
                 frmMain.sld17.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(17))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(17)
             Case 17
                 GlobalVars.MinValue(18) = sls.Value
                 frmMain.sld18.Minimum = sls.Value
                 frmMain.sld18.Value = sls.Value
-                lblMin.Text = "Minimum Movement : " & CStr(GlobalVars.MinValue(18))
+                lblMin.Text = "Minimum Movement : " & GlobalVars.MinValue(18)
         End Select
         GlobalVars.SendState = 31
         GlobalVars.FileChanged = True
@@ -955,7 +955,7 @@ Public Class frmSettings
         GlobalVars.CenterValue(ServoIndex + 1) = DefaultCenter
         btnRstOffset.Enabled = False
         btnCent.Enabled = True
-        lblCent.Text = "Center Position : " & CStr(GlobalVars.CenterValue(ServoIndex + 1))
+        lblCent.Text = "Center Position : " & GlobalVars.CenterValue(ServoIndex + 1)
 
         ' This raises sls_ValueChanged, which moves the main slider to 1500 if that is inside its
         ' range.
