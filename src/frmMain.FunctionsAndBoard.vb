@@ -265,7 +265,7 @@ Partial Public Class frmMain
         SendState = 11 'Save Configuration
     End Sub
 
-    Private Sub btnGenArdionoCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenArdionoCode.Click
+    Private Sub btnGenArduinoCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenArduinoCode.Click
         GenerateArduinoCode()
     End Sub
 

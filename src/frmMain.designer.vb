@@ -180,7 +180,7 @@ Partial Class frmMain
         Me.cmdSaveFile = New System.Windows.Forms.Button
         Me.Label3 = New System.Windows.Forms.Label
         Me.btnSaveConfig = New System.Windows.Forms.Button
-        Me.btnGenArdionoCode = New System.Windows.Forms.Button
+        Me.btnGenArduinoCode = New System.Windows.Forms.Button
         Me.CM1 = New AxMSCommLib.AxMSComm
         Me.txtArduinoMain = New System.Windows.Forms.RichTextBox
         Me.sld1 = New System.Windows.Forms.TrackBar
@@ -2013,15 +2013,15 @@ Partial Class frmMain
         Me.btnSaveConfig.Text = "Save Configuration to Controller"
         Me.btnSaveConfig.UseVisualStyleBackColor = True
         '
-        'btnGenArdionoCode
+        'btnGenArduinoCode
         '
-        Me.btnGenArdionoCode.ForeColor = System.Drawing.Color.Purple
-        Me.btnGenArdionoCode.Location = New System.Drawing.Point(6, 488)
-        Me.btnGenArdionoCode.Name = "btnGenArdionoCode"
-        Me.btnGenArdionoCode.Size = New System.Drawing.Size(203, 25)
-        Me.btnGenArdionoCode.TabIndex = 390
-        Me.btnGenArdionoCode.Text = "Generate Arduino Code"
-        Me.btnGenArdionoCode.UseVisualStyleBackColor = True
+        Me.btnGenArduinoCode.ForeColor = System.Drawing.Color.Purple
+        Me.btnGenArduinoCode.Location = New System.Drawing.Point(6, 488)
+        Me.btnGenArduinoCode.Name = "btnGenArduinoCode"
+        Me.btnGenArduinoCode.Size = New System.Drawing.Size(203, 25)
+        Me.btnGenArduinoCode.TabIndex = 390
+        Me.btnGenArduinoCode.Text = "Generate Arduino Code"
+        Me.btnGenArduinoCode.UseVisualStyleBackColor = True
         '
         'CM1
         '
@@ -2353,7 +2353,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.sld1)
         Me.Controls.Add(Me.txtArduinoMain)
         Me.Controls.Add(Me.CM1)
-        Me.Controls.Add(Me.btnGenArdionoCode)
+        Me.Controls.Add(Me.btnGenArduinoCode)
         Me.Controls.Add(Me.btnSaveConfig)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.cmdSaveFile)

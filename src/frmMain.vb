@@ -231,7 +231,7 @@ Partial Public Class frmMain
     Friend WithEvents chkIdle18 As System.Windows.Forms.CheckBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents btnSaveConfig As System.Windows.Forms.Button
-    Friend WithEvents btnGenArdionoCode As System.Windows.Forms.Button
+    Friend WithEvents btnGenArduinoCode As System.Windows.Forms.Button
     ''' <summary>
     ''' This is an ActiveX wrapper, so the MSComm control has to be registered on the machine or the
     ''' form fails while it is being built.

@@ -11,7 +11,7 @@ Public Class Job11ArduinoCodeTests
                   Ui.Click(m.btnBeep)
                   Direction(3) = False
               End Sub)
-        Dim pending = Ui.Begin(Sub(m) Ui.Click(m.btnGenArdionoCode))
+        Dim pending = Ui.Begin(Sub(m) Ui.Click(m.btnGenArduinoCode))
         Assert.StartsWith("Code Generated For Arduino and copied to ClipBoard.", Ui.Reply(DialogResult.OK))
         Ui.Finish(pending)
         Dim code As String = Ui.Get(Function(m) Clipboard.GetText())

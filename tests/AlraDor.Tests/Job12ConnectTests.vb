@@ -31,7 +31,7 @@ Public Class Job12ConnectTests
             Assert.Equal("Center Position : 1610", Ui.Get(Function(m) Ui.Settings().lblCent.Text))
             Ui.Do(Sub(m) Ui.Leave(Ui.Settings()))
 
-            Dim pending = Ui.Begin(Sub(m) Ui.Click(m.btnGenArdionoCode))
+            Dim pending = Ui.Begin(Sub(m) Ui.Click(m.btnGenArduinoCode))
             Assert.Equal("A device is connected to software, Do you want to disconnect it now?", Ui.Reply(DialogResult.No))
             Ui.Finish(pending)
             Disconnect()
