@@ -169,9 +169,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        Dim result As Byte
-
-        result = MsgBox("Do you want to delete all data in list?", MsgBoxStyle.YesNo, "Clear All Data?")
+        Dim result As Integer = MsgBox("Do you want to delete all data in list?", MsgBoxStyle.YesNo, "Clear All Data?")
         If result = MsgBoxResult.Yes Then
 
             CodeFlow.Rows.Clear()
